@@ -1,0 +1,6 @@
+''' <summary>
+''' Holds no code beyond the designer's button and checkbox.
+''' </summary>
+Class Excel_Export
+
+End Class

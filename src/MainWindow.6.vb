@@ -1,0 +1,582 @@
+Imports System.IO
+Imports System.Net
+
+Partial Public Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+
+    ''' <summary>
+    ''' Fills the site B fields from the site grid row with the same index as the selected name. The
+    ''' combo items must therefore stay in the same order as the grid rows.
+    ''' </summary>
+    Private Sub sitename2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles sitename2.SelectedIndexChanged
+        Dim Rowsel As Integer
+        Dim NorS As String
+        Dim EorW As String
+
+
+        Rowsel = sitename2.SelectedIndex
+
+        lat2deg.Text = DataGridView3.Item("latdeg", Rowsel).Value
+        lat2min.Text = DataGridView3.Item("latmin", Rowsel).Value
+        lat2sec.Text = DataGridView3.Item("latsec", Rowsel).Value
+
+
+        NorS = DataGridView3.Item("NorS", Rowsel).Value
+
+        ' Any value other than "N", including an empty cell, is shown as South.
+        If NorS = "N" Then
+            Site2NorS.Text = "North (+)"
+        Else
+            Site2NorS.Text = "South (-)"
+        End If
+
+        lon2deg.Text = DataGridView3.Item("londeg", Rowsel).Value
+        lon2min.Text = DataGridView3.Item("lonmin", Rowsel).Value
+        lon2sec.Text = DataGridView3.Item("lonsec", Rowsel).Value
+
+
+        EorW = DataGridView3.Item("EorW", Rowsel).Value
+
+        ' Any value other than "E" is shown as West.
+        If EorW = "E" Then
+            Site2EorW.Text = "East (+)"
+        Else
+            Site2EorW.Text = "West (-)"
+        End If
+
+        ' Writing lat2dec here raises lat2dec_TextChanged. That handler rewrites the degree,
+        ' minute and second boxes and the N/S selection from the stored decimal value. The
+        ' conversion below therefore reads those rewritten boxes, not the degree, minute and
+        ' second cells loaded above.
+        lat2dec.Text = DataGridView3.Item("dlat", Rowsel).Value
+        ' Likewise, lon2dec_TextChanged replaces the longitude boxes and the E/W selection before
+        ' they are read below.
+        lon2dec.Text = DataGridView3.Item("dlon", Rowsel).Value
+        site2TH.Text = DataGridView3.Item("towerheight", Rowsel).Value
+        site2ge.Text = DataGridView3.Item("GE", Rowsel).Value
+        site2AMSL.Text = DataGridView3.Item("AMSL_", Rowsel).Value
+
+        ' Rebuilds the decimal value from the boxes. For example, 51° 30' 36" gives 51 + 30/60 +
+        ' 36/3600 = 51.51. CDbl throws if a box is empty or not a number, and nothing in this
+        ' handler catches it.
+        lat2 = CDbl(lat2deg.Text) + (CDbl(lat2min.Text) / 60) + (CDbl(lat2sec.Text) / 3600)
+        ' The sign comes from the combo text, so these literals must match the item texts exactly.
+        ' Any other text leaves the value positive.
+        If Site2NorS.Text = "South (-)" Then lat2 = lat2 * -1
+        lon2 = CDbl(lon2deg.Text) + (CDbl(lon2min.Text) / 60) + (CDbl(lon2sec.Text) / 3600)
+        If Site2EorW.Text = "West (-)" Then lon2 = lon2 * -1
+        lat2 = Math.Round(lat2, 6)
+        lon2 = Math.Round(lon2, 6)
+
+        ' Assigning the rounded values raises the TextChanged handlers again, so the degree boxes
+        ' end up as the split of this six-decimal value.
+        lat2dec.Text = lat2
+        lon2dec.Text = lon2
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CBTerrainError.CheckedChanged
+        ' Redraws only once a path has been computed. Until then PathDistanceM is not above zero
+        ' and there is nothing to chart.
+        If GoogleData.PathDistanceM > 0 Then Create_Chart(GoogleData)
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CBEarthCurve.CheckedChanged
+        If GoogleData.PathDistanceM > 0 Then Create_Chart(GoogleData)
+    End Sub
+
+    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles CBFresnelZone.CheckedChanged
+        If GoogleData.PathDistanceM > 0 Then Create_Chart(GoogleData)
+    End Sub
+
+    Private Sub CheckBox4_CheckedChanged(sender As Object, e As EventArgs) Handles CBPathProfile.CheckedChanged
+        If GoogleData.PathDistanceM > 0 Then Create_Chart(GoogleData)
+    End Sub
+    Private Sub CBfresnelzone60_CheckedChanged(sender As Object, e As EventArgs) Handles CBfresnelzone60.CheckedChanged
+        If GoogleData.PathDistanceM > 0 Then Create_Chart(GoogleData)
+    End Sub
+
+    Private Sub CB2EarthCurve_CheckedChanged(sender As Object, e As EventArgs) Handles CB2EarthCurve.CheckedChanged
+        ' The second chart is redrawn for the stored Workingdatapoint, so toggling an option keeps
+        ' the currently chosen point.
+        If GoogleData.PathDistanceM > 0 Then Create_Chart2(GoogleData, GoogleData.Workingdatapoint)
+    End Sub
+
+    Private Sub CB2TerrainError_CheckedChanged(sender As Object, e As EventArgs) Handles CB2TerrainError.CheckedChanged
+        If GoogleData.PathDistanceM > 0 Then Create_Chart2(GoogleData, GoogleData.Workingdatapoint)
+    End Sub
+
+    Private Sub CB2Fresnel_CheckedChanged(sender As Object, e As EventArgs) Handles CB2Fresnel.CheckedChanged
+        If GoogleData.PathDistanceM > 0 Then Create_Chart2(GoogleData, GoogleData.Workingdatapoint)
+    End Sub
+
+    Private Sub CB2Fresnel60_CheckedChanged(sender As Object, e As EventArgs) Handles CB2Fresnel60.CheckedChanged
+        If GoogleData.PathDistanceM > 0 Then Create_Chart2(GoogleData, GoogleData.Workingdatapoint)
+    End Sub
+
+    Private Sub CB2Path_CheckedChanged(sender As Object, e As EventArgs) Handles CB2Path.CheckedChanged
+        If GoogleData.PathDistanceM > 0 Then Create_Chart2(GoogleData, GoogleData.Workingdatapoint)
+    End Sub
+
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles AEquimentbutton.Click
+        EquipmentTab.Show()
+    End Sub
+
+    Private Sub SiteAupdate_Click(sender As Object, e As EventArgs) Handles SiteAupdate.Click
+
+
+        ' SelectedIndex is -1 when the typed name is not one of the list items.
+        AddorUpdateSite_A_Database(Sitename1.SelectedIndex, "Site Updated")
+
+
+    End Sub
+
+    Private Sub DataGridView3_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView3.CellClick
+        Dim googleMapsAPIStr As String
+        Dim Lat As String
+        Dim Lon As String
+
+        Dim RowSel As Integer
+        Dim strmaptype As String
+        Dim strsize As String
+        Dim strmarker As String
+
+        RowSel = DataGridView3.CurrentCell.RowIndex
+
+        ' Clicks on the column header report row -1 and load no map.
+        If e.RowIndex <> -1 Then ' Header row is -1
+
+
+
+            ' Cells 10 and 11 hold the decimal latitude and longitude, the same columns the site
+            ' file writes as its decimal fields.
+            Lat = DataGridView3.Rows(e.RowIndex).Cells(10).Value.ToString
+            Lon = DataGridView3.Rows(e.RowIndex).Cells(11).Value.ToString
+
+
+            ' The map is centred on the site at 640x640, with a marker on the same point and a
+            ' fixed zoom of 17.
+            googleMapsAPIStr = "http://maps.googleapis.com/maps/api/staticmap?center=" & Lat & "," & Lon & "&size=640x640"
+
+
+            googleMapsAPIStr = googleMapsAPIStr & " &markers=color:blue%7Clabel:*%7C" & Lat & "," & Lon
+
+
+            googleMapsAPIStr = googleMapsAPIStr & "&Zoom=17"
+
+
+            If RBsitemapSat.Checked Then
+
+                strmaptype = googleMapsAPIStr & "&maptype=satellite"
+            ElseIf RBsitemapHybrid.Checked Then
+
+                strmaptype = googleMapsAPIStr & "&maptype=hybrid"
+            ElseIf RBsitemapRoadmap.Checked Then
+
+                strmaptype = googleMapsAPIStr & "&maptype=roadmap"
+
+            Else
+
+
+                ' With no map-type button checked, the terrain map is requested.
+                strmaptype = googleMapsAPIStr & "&maptype=terrain"
+            End If
+
+            ' The download runs on the UI thread, so the form does not respond until the image
+            ' arrives.
+            PictureBox4.Image = New System.Drawing.Bitmap(New MemoryStream(New WebClient().DownloadData(strmaptype)))
+        End If
+    End Sub
+
+    Private Sub DeleteSite_Click(sender As Object, e As EventArgs) Handles DeleteSite.Click
+        Dim RowSel As Integer
+
+
+        If DataGridView3.CurrentRow.Index >= 0 Then
+
+            RowSel = DataGridView3.CurrentRow.Index
+            Dim result As DialogResult
+            result = MessageBox.Show("Do you wish to Delete the currently selected site?",
+                     "Delete Site", System.Windows.Forms.MessageBoxButtons.YesNo)
+
+            If result = DialogResult.Yes Then
+                MsgBox("index = " + CStr(DataGridView3.CurrentRow.Index))
+                ' The row leaves the grid before the file is rewritten, because the file is
+                ' rebuilt from the grid contents.
+                DataGridView3.Rows.Remove(DataGridView3.Rows(RowSel))
+
+                Dim csvfilenamebackup As String
+                Dim SitesFile As System.IO.StreamWriter
+
+                ' The backup keeps the file as it was before this delete; for example, sites.csv
+                ' is copied to sites_Backup.csv.
+                csvfilenamebackup = SiteFileName.Replace(".csv", "_Backup.csv")
+                Try
+                    ' File.Copy without the overwrite flag throws if the target exists, so any old
+                    ' backup is deleted first.
+                    If System.IO.File.Exists(csvfilenamebackup) Then
+                        System.IO.File.Delete(csvfilenamebackup)
+                        System.IO.File.Copy(SiteFileName, csvfilenamebackup)
+                    Else
+                        System.IO.File.Copy(SiteFileName, csvfilenamebackup)
+                    End If
+
+                    If System.IO.File.Exists(SiteFileName) Then
+                        System.IO.File.Delete(SiteFileName)
+
+                        SitesFile = New System.IO.StreamWriter(SiteFileName)
+
+
+                        Dim tmpstring1 As String
+                        Dim tmpstring2 As String
+                        Dim tmpstring3 As String
+                        Dim tmpstring4 As String
+                        Dim tmpstring5 As String
+                        Dim tmpstring6 As String
+                        Dim tmpstring7 As String
+                        Dim tmpstring8 As String
+                        Dim tmpstring9 As String
+                        Dim tmpstring10 As String
+                        Dim tmpstring11 As String
+                        Dim tmpstring12 As String
+                        Dim tmpstring13 As String
+                        Dim tmpstring14 As String
+                        Dim tmpstring15 As String
+
+                        ' The header line takes the text of the first 15 columns. The row loop
+                        ' writes the same 15 columns in the same order, so both must change
+                        ' together.
+                        tmpstring1 = DataGridView3.Columns(0).HeaderText
+                        tmpstring2 = DataGridView3.Columns(1).HeaderText
+                        tmpstring3 = DataGridView3.Columns(2).HeaderText
+                        tmpstring4 = DataGridView3.Columns(3).HeaderText
+                        tmpstring5 = DataGridView3.Columns(4).HeaderText
+                        tmpstring6 = DataGridView3.Columns(5).HeaderText
+                        tmpstring7 = DataGridView3.Columns(6).HeaderText
+                        tmpstring8 = DataGridView3.Columns(7).HeaderText
+                        tmpstring9 = DataGridView3.Columns(8).HeaderText
+                        tmpstring10 = DataGridView3.Columns(9).HeaderText
+                        tmpstring11 = DataGridView3.Columns(10).HeaderText
+                        tmpstring12 = DataGridView3.Columns(11).HeaderText
+                        tmpstring13 = DataGridView3.Columns(12).HeaderText
+                        tmpstring14 = DataGridView3.Columns(13).HeaderText
+                        tmpstring15 = DataGridView3.Columns(14).HeaderText
+                        Dim Output1 As String = tmpstring1 + "," + tmpstring2 + "," + tmpstring3 + "," + tmpstring4 + "," + tmpstring5 + "," + tmpstring6 + "," + tmpstring7 + "," + tmpstring8 + "," + tmpstring9 + "," + tmpstring10 + "," + tmpstring11 + "," + tmpstring12 + "," + tmpstring13 + "," + tmpstring14 + "," + tmpstring15
+                        SitesFile.WriteLine(Output1)
+
+
+                        ' The last grid row is not written. With the grid's new-row entry enabled,
+                        ' that row is the empty one.
+                        For J = 0 To DataGridView3.RowCount - 2
+
+
+                            Dim tmpsiteid As Integer
+                            Dim tmpsitename As String
+                            Dim tmpdeg As Integer
+                            Dim tmpmin As Integer
+                            Dim tmpsec As Double
+                            Dim tmpNS As Char
+                            Dim tmplondeg As Integer
+                            Dim tmplonmin As Integer
+                            Dim tmplonsec As Double
+                            Dim tmpEW As Char
+                            Dim tmpdec_lat As Double
+                            Dim tmpdec_lon As Double
+                            Dim tmpth As Double
+                            Dim tmpge As Double
+                            Dim tmpamsl As Double
+
+                            ' Each cell converts to its typed local. A cell that will not convert
+                            ' throws and ends in the message box below.
+                            tmpsiteid = DataGridView3.Item(0, J).Value
+                            tmpsitename = DataGridView3.Item(1, J).Value
+                            tmpdeg = DataGridView3.Item(2, J).Value
+                            tmpmin = DataGridView3.Item(3, J).Value
+                            tmpsec = DataGridView3.Item(4, J).Value
+                            ' Only the first character of the N/S and E/W cells is kept.
+                            tmpNS = DataGridView3.Item(5, J).Value
+                            tmplondeg = DataGridView3.Item(6, J).Value
+                            tmplonmin = DataGridView3.Item(7, J).Value
+                            tmplonsec = DataGridView3.Item(8, J).Value
+                            tmpEW = DataGridView3.Item(9, J).Value
+                            tmpdec_lat = DataGridView3.Item(10, J).Value
+                            tmpdec_lon = DataGridView3.Item(11, J).Value
+                            tmpth = DataGridView3.Item(12, J).Value
+                            tmpge = DataGridView3.Item(13, J).Value
+                            tmpamsl = DataGridView3.Item(14, J).Value
+
+                            Output1 = tmpsiteid & "," & tmpsitename & "," & tmpdeg & "," & tmpmin & "," & tmpsec & "," & tmpNS & "," & tmplondeg & "," & tmplonmin & "," & tmplonsec & "," & tmpEW & "," & tmpdec_lat & "," & tmpdec_lon & "," & tmpth & "," & tmpge & "," & tmpamsl
+                            SitesFile.WriteLine(Output1)
+
+                        Next
+
+
+                        SitesFile.Close()
+                    End If
+                    MessageBox.Show("Site Deleted")
+                Catch ex As Exception
+
+                    MessageBox.Show(ex.Message)
+                End Try
+            End If
+
+
+        End If
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Matches the typed site names against the grid. The first row with that name supplies the ID,
+    ''' so duplicate names resolve to the earliest row.
+    ''' </summary>
+    Private Sub AddPath_Click(sender As Object, e As EventArgs) Handles AddPath.Click
+        ' Need to check both Sites are added so look up the SitesIds from the grid
+        Dim i As Integer = 0
+
+        Dim sitea As Boolean = False
+        Dim siteb As Boolean = False
+        Dim siteaid As Integer
+        Dim siteAname As String = ""
+        Dim siteidb As Integer
+        Dim siteBname As String = ""
+
+        While i < DataGridView3.RowCount And sitea = False  ' Until sitea has been found
+
+            ' An empty name never matches. VB's And evaluates both sides, so the grid cell is read
+            ' either way.
+            If Sitename1.Text = DataGridView3.Item("Sitename", i).Value And Sitename1.Text <> "" Then
+                sitea = True
+                siteaid = DataGridView3.Item("SiteID", i).Value
+                siteAname = DataGridView3.Item("SiteName", i).Value
+            End If
+
+            i = i + 1
+        End While
+
+        i = 0
+        While i < DataGridView3.RowCount And siteb = False  ' Until siteb has been found
+
+            If sitename2.Text = DataGridView3.Item("Sitename", i).Value And sitename2.Text <> "" Then
+                siteb = True
+                siteidb = DataGridView3.Item("SiteID", i).Value
+                siteBname = DataGridView3.Item("SiteName", i).Value
+            End If
+
+            i = i + 1
+        End While
+
+        If sitea = True And siteb = True Then
+            Dim rownum As Integer
+            ' Captured before Rows.Add. With the trailing new-row entry present, the added row is
+            ' inserted above it and takes this index.
+            rownum = DataGridView4.RowCount - 1
+            Try
+                DataGridView4.Rows.Add()
+
+                DataGridView4.Item("siteIDA", rownum).Value = siteaid
+                DataGridView4.Item("siteAname", rownum).Value = siteAname
+                DataGridView4.Item("RCA", rownum).Value = PathEquiment.RC_A
+                DataGridView4.Item("siteIDb", rownum).Value = siteidb
+                DataGridView4.Item("siteBname", rownum).Value = siteBname
+                DataGridView4.Item("RCB", rownum).Value = PathEquiment.RC_B
+                DataGridView4.Item("RadioType", rownum).Value = PathEquiment.RadioEquiment
+                DataGridView4.Item("Manufacture", rownum).Value = PathEquiment.Manufacture
+                DataGridView4.Item("Model", rownum).Value = PathEquiment.Model
+                DataGridView4.Item("txfreq", rownum).Value = PathEquiment.TXFreq
+                DataGridView4.Item("rxfreq", rownum).Value = PathEquiment.RXFreq
+                DataGridView4.Item("txchannel", rownum).Value = PathEquiment.TXChannel
+                DataGridView4.Item("rxchannel", rownum).Value = PathEquiment.RXChannel
+                DataGridView4.Item("Bandwidth", rownum).Value = PathEquiment.Bandwidth
+                DataGridView4.Item("ModulationType", rownum).Value = PathEquiment.TXModulation
+                DataGridView4.Item("DuplexSpacing", rownum).Value = PathEquiment.DuplexSpacing
+                DataGridView4.Item("ReceiverSensitivity", rownum).Value = PathEquiment.RXSensitivity
+                DataGridView4.Item("FadeMargin", rownum).Value = PathEquiment.Fademargin
+                ' The polarisation and ATPC cells are set only when true; otherwise they keep the
+                ' new row's empty value.
+                If PathEquiment.PolarH = True Then DataGridView4.Item("PolH", rownum).Value = True
+                If PathEquiment.PolarV = True Then DataGridView4.Item("PolV", rownum).Value = True
+                If PathEquiment.ATPC = True Then DataGridView4.Item("ATPC", rownum).Value = True
+                DataGridView4.Item("TargetRSL", rownum).Value = PathEquiment.targetRSL
+                DataGridView4.Item("RadioATXPower", rownum).Value = PathEquiment.TXPowerA
+                DataGridView4.Item("RadioAAntGain", rownum).Value = PathEquiment.AntGainA
+                DataGridView4.Item("RadioAAnttype", rownum).Value = PathEquiment.AntTypeA
+                DataGridView4.Item("RadioAAntSize", rownum).Value = PathEquiment.AntSizeA
+                DataGridView4.Item("RadioAcableloss", rownum).Value = PathEquiment.CablelossA
+                DataGridView4.Item("RadioBTXPower", rownum).Value = PathEquiment.TXPowerB
+                DataGridView4.Item("RadioBAntGain", rownum).Value = PathEquiment.AntGainB
+                DataGridView4.Item("RadioBAnttype", rownum).Value = PathEquiment.AntTypeB
+                DataGridView4.Item("RadioBAntSize", rownum).Value = PathEquiment.AntSizeB
+                DataGridView4.Item("RadioBcableloss", rownum).Value = PathEquiment.CablelossB
+
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
+            writePathFile("Path Added to Database")
+        Else
+
+            MsgBox(" Please make sure you have added both sites to the Site Database ")
+
+        End If
+
+    End Sub
+
+    Private Sub Delete_Click(sender As Object, e As EventArgs) Handles Delete.Click
+        Dim RowSel As Integer
+
+        If DataGridView4.CurrentRow.Index >= 0 Then
+
+            RowSel = DataGridView4.CurrentRow.Index
+            Dim result As DialogResult
+
+            result = MessageBox.Show("Do you wish to Delete the currently selected Path?",
+                    "Delete Path", System.Windows.Forms.MessageBoxButtons.YesNo)
+
+            If result = DialogResult.Yes Then
+
+                DataGridView4.Rows.Remove(DataGridView4.Rows(RowSel))
+                ' The row is removed from the grid before writePathFile is called with this status
+                ' text.
+                writePathFile("Path Removed from Database")
+
+            End If
+        End If
+    End Sub
+
+    Private Sub Update_Click(sender As Object, e As EventArgs) Handles Update.Click
+        Dim RowSel As Integer
+
+        If DataGridView4.CurrentRow.Index >= 0 Then
+
+            RowSel = DataGridView4.CurrentRow.Index
+            Dim result As DialogResult
+
+            result = MessageBox.Show("Do you wish to Commit the Changes to the Path Database?",
+                    "Update Path", System.Windows.Forms.MessageBoxButtons.YesNo)
+
+            If result = DialogResult.Yes Then
+                ' Cell edits are already in the grid; this only asks for confirmation before
+                ' calling writePathFile.
+                writePathFile("Path Updated")
+
+
+            End If
+        End If
+    End Sub
+
+    Private Sub Map_Click(sender As Object, e As EventArgs) Handles Map.Click
+        MsgBox("Still working on this detail not sure if it will call google earth or google maps or mapinfo or export a KML file ")
+    End Sub
+
+
+    Private Sub lat1dec_TextChanged(sender As Object, e As EventArgs) Handles lat1dec.TextChanged
+
+        Dim dec_latorlon As Double
+        Dim deg As Integer
+        Dim min As Double
+        Dim sec As Double
+
+        ' Text that does not parse as a number, such as a lone minus sign while typing, leaves the
+        ' other boxes unchanged.
+        If Not Double.TryParse(lat1dec.Text, dec_latorlon) Then Exit Sub
+
+        ' Zero and negative values select index 1, so 0.0 shows as South. The combo must list
+        ' North first and South second, matching the texts used when a site is loaded.
+        If dec_latorlon > 0 Then
+            Site1NorS.SelectedIndex = 0
+        Else
+            Site1NorS.SelectedIndex = 1
+            dec_latorlon = Math.Abs(dec_latorlon)
+        End If
+        ' Splits the absolute value. For example, 33.8568 gives 33 degrees; 0.8568 × 60 = 51.408
+        ' gives 51 minutes; 0.408 × 60 = 24.48 seconds.
+        deg = Int(dec_latorlon)
+        min = dec_latorlon - deg
+        min = min * 60
+        sec = min - Int(min)
+        sec = sec * 60
+        Lat1deg.Text = deg
+        Lat1Min.Text = Int(min)
+        ' Degrees and minutes are truncated, while seconds are rounded to two places.
+        lat1sec.Text = Math.Round(sec, 2)
+
+
+    End Sub
+    Private Sub lon1dec_TextChanged(sender As Object, e As EventArgs) Handles lon1dec.TextChanged
+
+        Dim dec_latorlon As Double
+        Dim deg As Integer
+        Dim min As Double
+        Dim sec As Double
+
+        ' Same conversion as the latitude handler. Index 0 must be East and index 1 West.
+        If Not Double.TryParse(lon1dec.Text, dec_latorlon) Then Exit Sub
+        If dec_latorlon > 0 Then
+            Site1EorW.SelectedIndex = 0
+        Else
+            Site1EorW.SelectedIndex = 1
+            dec_latorlon = Math.Abs(dec_latorlon)
+        End If
+        deg = Int(dec_latorlon)
+        min = dec_latorlon - deg
+        min = min * 60
+        sec = min - Int(min)
+        sec = sec * 60
+        lon1deg.Text = deg
+        lon1min.Text = Int(min)
+        lon1sec.Text = Math.Round(sec, 2)
+    End Sub
+
+    Private Sub lat2dec_TextChanged(sender As Object, e As EventArgs) Handles lat2dec.TextChanged
+        Dim dec_latorlon As Double
+        Dim deg As Integer
+        Dim min As Double
+        Dim sec As Double
+
+        ' Same conversion for site B latitude. It also runs when a site B name is selected,
+        ' because that handler writes this box.
+        If Not Double.TryParse(lat2dec.Text, dec_latorlon) Then Exit Sub
+        If dec_latorlon > 0 Then
+            Site2NorS.SelectedIndex = 0
+        Else
+            Site2NorS.SelectedIndex = 1
+            dec_latorlon = Math.Abs(dec_latorlon)
+        End If
+        deg = Int(dec_latorlon)
+        min = dec_latorlon - deg
+        min = min * 60
+        sec = min - Int(min)
+        sec = sec * 60
+        lat2deg.Text = deg
+        lat2min.Text = Int(min)
+        lat2sec.Text = Math.Round(sec, 2)
+    End Sub
+
+    Private Sub lon2dec_TextChanged(sender As Object, e As EventArgs) Handles lon2dec.TextChanged
+
+        Dim dec_latorlon As Double
+        Dim deg As Integer
+        Dim min As Double
+        Dim sec As Double
+
+        ' Same conversion for site B longitude, with index 0 East and index 1 West.
+        If Not Double.TryParse(lon2dec.Text, dec_latorlon) Then Exit Sub
+        If dec_latorlon > 0 Then
+            Site2EorW.SelectedIndex = 0
+        Else
+            Site2EorW.SelectedIndex = 1
+            dec_latorlon = Math.Abs(dec_latorlon)
+        End If
+        deg = Int(dec_latorlon)
+        min = dec_latorlon - deg
+        min = min * 60
+        sec = min - Int(min)
+        sec = sec * 60
+        lon2deg.Text = deg
+        lon2min.Text = Int(min)
+        lon2sec.Text = Math.Round(sec, 2)
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,90 @@
+Module PathErrorchecking
+    ''' <summary>
+    ''' DataGridView1 is cleared here but DataGridView2 is not. Only the first loop fills
+    ''' DataGridView2, with one row per checked point. DataGridView1 gets only the reported
+    ''' violations.
+    ''' </summary>
+    Sub DoWeHaveAPath(ByRef googledata As GE_Point)
+        MainWindow.DataGridView1.Rows.Clear() 'Clear data grid
+
+        Dim PathViolation As Boolean = False
+        Dim GEViolation As Boolean = False
+        Dim RXGE As Integer
+        Dim TXRx As Integer = 1
+        Dim linenumber As Integer = 1
+        ' Math the GE profile >= Groundswell/objects , Dist , GE profile, GE Error + GE profile
+
+        'Check to see if there is a violation of the GE results to terrian
+        For RXGE = 1 To googledata.NumberOfDatapoints - 2 'starts at 1 to miss the first point
+
+            ' Indexes 1 to NumberOfDatapoints - 2 skip both end points. With 10 points, indexes 1
+            ' to 8 are checked. With fewer than 3 points no rows are added. Cells fill by
+            ' position, so this order must match the grid's columns.
+            MainWindow.DataGridView2.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), googledata.GE_Error(RXGE), googledata.FresnelZone(RXGE), googledata.Groundswell(RXGE), googledata.path(RXGE))
+
+            If googledata.GE(RXGE) > googledata.path(RXGE) And Not PathViolation Then
+                PathViolation = True
+                ' GEViolation stays True for the rest of the call. Once terrain is above path, the
+                ' three later checks are skipped and only blocked points are listed.
+                GEViolation = True
+
+                MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "Path Blocked")
+                linenumber = linenumber + 1
+            Else
+                PathViolation = False
+            End If
+
+        Next RXGE
+
+        'Check to see if there is a violation of the GE error results to terrian
+        PathViolation = False
+        If Not GEViolation Then
+            For RXGE = 1 To googledata.NumberOfDatapoints - 2 'starts at 1 to miss the first point
+                ' Adding GE_Error first lets a point fail here even though it passed the plain
+                ' terrain check.
+                If (googledata.GE(RXGE) + googledata.GE_Error(RXGE)) > googledata.path(RXGE) And Not PathViolation Then
+                    PathViolation = True
+                    MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "*Path Terrian Error Violation ")
+                    linenumber = linenumber + 1
+                Else
+                    PathViolation = False
+                End If
+
+            Next RXGE
+        End If
+
+
+        'Check to see if there is a violation of the GE results to  60% Fresnel Zone
+        PathViolation = False
+        If Not GEViolation Then
+            For RXGE = 1 To googledata.NumberOfDatapoints - 2 'starts at 1 to miss the first point
+                ' This check compares against FresnelZone60 instead of path, so terrain must stay
+                ' clear of that line, not just below the path.
+                If googledata.GE(RXGE) > googledata.FresnelZone60(RXGE) And Not PathViolation Then
+                    PathViolation = True
+                    MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "*Fresnel Zone 60%")
+                    linenumber = linenumber + 1
+                Else
+                    PathViolation = False
+                End If
+
+            Next RXGE
+        End If
+        'Check to see if there is a violation of the GE  error to  60% Fresnel Zone
+        PathViolation = False
+        If Not GEViolation Then
+            For RXGE = 1 To googledata.NumberOfDatapoints - 2 'starts at 1 to miss the first point
+                If (googledata.GE(RXGE) + googledata.GE_Error(RXGE)) > googledata.FresnelZone60(RXGE) And Not PathViolation Then
+                    PathViolation = True
+                    MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "*Fresnel Zone 60% GE Error")
+                    linenumber = linenumber + 1
+                Else
+                    PathViolation = False
+                End If
+
+            Next RXGE
+        End If
+
+    End Sub
+
+End Module
