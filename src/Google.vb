@@ -58,7 +58,7 @@ Public Class Google
 
         'see class definition for how this is disclosed
 
-        'Goes from 0 to 44, then 44 to 88 etc....starting points
+        'Goes from 0 to 44, then 45 to 87 etc....starting points
 
         k = 0
         m = GoogleRequestLength
@@ -74,7 +74,7 @@ Public Class Google
 
             '
             For j = k To m - 2
-                ' 0 to 44, then 44 to 88
+                ' 0 to 44, then 45 to 87
                 q = q & G_P.lat_array(j) & "," & G_P.lon_array(j) & "|"
                 'settup inital request q, uses k as starting value/loop value and M as end value
 
@@ -138,8 +138,8 @@ Public Class Google
                     e_rror = Strings.Left(sPass(m), 8)
 
                     If e_rror > 11 Then
-                        G_P.GE_Error(Array_spot) = 15
-                    Else : G_P.GE_Error(Array_spot) = e_rror
+                        G_P.GE_Error(Array_spot - 1) = 15
+                    Else : G_P.GE_Error(Array_spot - 1) = e_rror
                     End If
 
                 End If
@@ -149,7 +149,7 @@ Public Class Google
             i = i + 1
 
             'Shifts both starting point and ending point up by the amount dictated in the Request_length
-            k = j
+            k = j + 1
             ' m was reused as the parse loop counter, so it must be reset here, after that loop,
             ' before the next batch.
             m = j + GoogleRequestLength - 1
@@ -165,7 +165,7 @@ Public Class Google
         q = "http://maps.googleapis.com/maps/api/elevation/xml?locations="
 
         For j = k To G_P.NumberOfDatapoints - 1
-            ' 0 to 43, then 44 to 87
+            ' from the first point no batch has sent, to the last
 
             q = q & G_P.lat_array(j) & "," & G_P.lon_array(j) & "|" & ""
         Next
@@ -198,8 +198,8 @@ Public Class Google
                 e_rror = Strings.Left(sPass(m), 8)
 
                 If e_rror > 11 Then
-                    G_P.GE_Error(Array_spot) = 15
-                Else : G_P.GE_Error(Array_spot) = e_rror
+                    G_P.GE_Error(Array_spot - 1) = 15
+                Else : G_P.GE_Error(Array_spot - 1) = e_rror
                 End If
 
             End If

@@ -268,6 +268,10 @@ Partial Public Class MainWindow
 		
 	End Sub
 	
+	Private Sub SiteBAddtoDatabase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SiteBAddtoDatabase.Click
+		AddorUpdateSite_B_Database(0, "Site Added to Database")
+	End Sub
+	
 	
 	#End Region
 	#End Region

@@ -182,19 +182,19 @@ Partial Public Class MainWindow
                 ' A failure while updating only shows its message. The file is still rewritten
                 ' from the grid afterwards.
                 Try
-                    DataGridView3.Item("siteID", SelectedRow).Value = ID_counter
-                    DataGridView3.Item("sitename", SelectedRow).Value = profileSiteName
-                    DataGridView3.Item("Latdeg", SelectedRow).Value = lat
-                    DataGridView3.Item("Latmin", SelectedRow).Value = latMin
-                    DataGridView3.Item("Latsec", SelectedRow).Value = latSec
+                    DataGridView3.Item("SiteID", SelectedRow).Value = ID_counter
+                    DataGridView3.Item("SiteName", SelectedRow).Value = profileSiteName
+                    DataGridView3.Item("LatDeg", SelectedRow).Value = lat
+                    DataGridView3.Item("LatMin", SelectedRow).Value = latMin
+                    DataGridView3.Item("LatSec", SelectedRow).Value = latSec
                     DataGridView3.Item("NorS", SelectedRow).Value = SiteHemisGAMSL1
-                    DataGridView3.Item("londeg", SelectedRow).Value = lon
-                    DataGridView3.Item("lonmin", SelectedRow).Value = lonMin
-                    DataGridView3.Item("lonsec", SelectedRow).Value = lonSec
+                    DataGridView3.Item("LonDeg", SelectedRow).Value = lon
+                    DataGridView3.Item("LonMin", SelectedRow).Value = lonMin
+                    DataGridView3.Item("LonSec", SelectedRow).Value = lonSec
                     DataGridView3.Item("EorW", SelectedRow).Value = SiteHemisGE1
-                    DataGridView3.Item("dlat", SelectedRow).Value = dlat
-                    DataGridView3.Item("dlon", SelectedRow).Value = dlon
-                    DataGridView3.Item("towerheight", SelectedRow).Value = TH21
+                    DataGridView3.Item("Dlat", SelectedRow).Value = dlat
+                    DataGridView3.Item("Dlon", SelectedRow).Value = dlon
+                    DataGridView3.Item("TowerHeight", SelectedRow).Value = TH21
                     DataGridView3.Item("GE", SelectedRow).Value = site1ELEV
                     ' azi is never assigned in this method, so this column always gets 0.
                     DataGridView3.Item("AMSL_", SelectedRow).Value = azi
@@ -305,8 +305,8 @@ Partial Public Class MainWindow
             Sitename1.Items.Clear()
             sitename2.Items.Clear()
             For I As Integer = 0 To DataGridView3.Rows.Count - 2
-                Sitename1.Items.Add(DataGridView3.Item("Sitename", I).Value)
-                sitename2.Items.Add(DataGridView3.Item("Sitename", I).Value)
+                Sitename1.Items.Add(DataGridView3.Item("SiteName", I).Value)
+                sitename2.Items.Add(DataGridView3.Item("SiteName", I).Value)
             Next
 
         End If

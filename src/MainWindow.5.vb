@@ -199,31 +199,31 @@ Partial Public Class MainWindow
                     With DataGridView3
 
                         ''set siteid numeric counter
-                        .Item("siteID", ndx).Value = Site2ID
+                        .Item("SiteID", ndx).Value = Site2ID
                         ''set sitename location 2
-                        .Item("sitename", ndx).Value = site2
+                        .Item("SiteName", ndx).Value = site2
                         ''set lat degree location 2
-                        .Item("Latdeg", ndx).Value = site2deg
+                        .Item("LatDeg", ndx).Value = site2deg
                         ''set lat minutes location 2
-                        .Item("Latmin", ndx).Value = site2min
+                        .Item("LatMin", ndx).Value = site2min
                         ''set lat seconds location 2
-                        .Item("Latsec", ndx).Value = site2sec
+                        .Item("LatSec", ndx).Value = site2sec
                         ''set NorS hemisphere for location 2 to the datagridview
                         .Item("NorS", ndx).Value = site2ns
                         ''set lon degree location 2
-                        .Item("londeg", ndx).Value = site2lon
+                        .Item("LonDeg", ndx).Value = site2lon
                         ''set lon min location 2
-                        .Item("lonmin", ndx).Value = site2lonmin
+                        .Item("LonMin", ndx).Value = site2lonmin
                         ''set lon sec location 2
-                        .Item("lonsec", ndx).Value = site2lonsec
+                        .Item("LonSec", ndx).Value = site2lonsec
                         ''set EorW hemisphere for location 2 to the datagridview
                         .Item("EorW", ndx).Value = site2ew
                         ''set decimal lat location 2
-                        .Item("dlat", ndx).Value = lat2
+                        .Item("Dlat", ndx).Value = lat2
                         ''set decimal lon location 2
-                        .Item("dlon", ndx).Value = lon2
+                        .Item("Dlon", ndx).Value = lon2
                         ''set tower height for location 2 to the datagridview
-                        .Item("towerheight", ndx).Value = site2Height
+                        .Item("TowerHeight", ndx).Value = site2Height
                         ''set ge for location 2
                         .Item("GE", ndx).Value = site2Elev
                         ''set AMSL for location 2
@@ -349,8 +349,8 @@ Partial Public Class MainWindow
             sitename2.Items.Clear()
             For index As Integer = 0 To DataGridView3.Rows.Count - 1 Step 1
                 If Not DataGridView3.Rows(index).IsNewRow Then
-                    Sitename1.Items.Add(DataGridView3.Item("Sitename", index).Value)
-                    sitename2.Items.Add(DataGridView3.Item("Sitename", index).Value)
+                    Sitename1.Items.Add(DataGridView3.Item("SiteName", index).Value)
+                    sitename2.Items.Add(DataGridView3.Item("SiteName", index).Value)
                 End If
             Next
 
@@ -465,11 +465,11 @@ Partial Public Class MainWindow
 
         'these bad boys will be outputed through a lookup of the datatable.
         '   Integer
-        Lat1deg.Text = DataGridView3.Item("latdeg", index).Value
-        Lat1Min.Text = DataGridView3.Item("latmin", index).Value
+        Lat1deg.Text = DataGridView3.Item("LatDeg", index).Value
+        Lat1Min.Text = DataGridView3.Item("LatMin", index).Value
 
         '   Double
-        lat1sec.Text = DataGridView3.Item("latsec", index).Value
+        lat1sec.Text = DataGridView3.Item("LatSec", index).Value
         '   Character
 
         nsstring = DataGridView3.Item("NorS", index).Value
@@ -483,11 +483,11 @@ Partial Public Class MainWindow
 
 
         '   Integer
-        lon1deg.Text = DataGridView3.Item("londeg", index).Value
-        lon1min.Text = DataGridView3.Item("lonmin", index).Value
+        lon1deg.Text = DataGridView3.Item("LonDeg", index).Value
+        lon1min.Text = DataGridView3.Item("LonMin", index).Value
 
         '   Double
-        lon1sec.Text = DataGridView3.Item("lonsec", index).Value
+        lon1sec.Text = DataGridView3.Item("LonSec", index).Value
 
         '   Character
         ewstring = DataGridView3.Item("EorW", index).Value
@@ -499,9 +499,9 @@ Partial Public Class MainWindow
         End If
 
         '  double lat
-        lat1dec.Text = DataGridView3.Item("dlat", index).Value
-        lon1dec.Text = DataGridView3.Item("dlon", index).Value
-        site1TH.Text = DataGridView3.Item("towerheight", index).Value
+        lat1dec.Text = DataGridView3.Item("Dlat", index).Value
+        lon1dec.Text = DataGridView3.Item("Dlon", index).Value
+        site1TH.Text = DataGridView3.Item("TowerHeight", index).Value
 
         site1ge.Text = DataGridView3.Item("GE", index).Value
         site1AMSL.Text = DataGridView3.Item("AMSL_", index).Value

@@ -17,9 +17,9 @@ Partial Public Class MainWindow
 
         Rowsel = sitename2.SelectedIndex
 
-        lat2deg.Text = DataGridView3.Item("latdeg", Rowsel).Value
-        lat2min.Text = DataGridView3.Item("latmin", Rowsel).Value
-        lat2sec.Text = DataGridView3.Item("latsec", Rowsel).Value
+        lat2deg.Text = DataGridView3.Item("LatDeg", Rowsel).Value
+        lat2min.Text = DataGridView3.Item("LatMin", Rowsel).Value
+        lat2sec.Text = DataGridView3.Item("LatSec", Rowsel).Value
 
 
         NorS = DataGridView3.Item("NorS", Rowsel).Value
@@ -31,9 +31,9 @@ Partial Public Class MainWindow
             Site2NorS.Text = "South (-)"
         End If
 
-        lon2deg.Text = DataGridView3.Item("londeg", Rowsel).Value
-        lon2min.Text = DataGridView3.Item("lonmin", Rowsel).Value
-        lon2sec.Text = DataGridView3.Item("lonsec", Rowsel).Value
+        lon2deg.Text = DataGridView3.Item("LonDeg", Rowsel).Value
+        lon2min.Text = DataGridView3.Item("LonMin", Rowsel).Value
+        lon2sec.Text = DataGridView3.Item("LonSec", Rowsel).Value
 
 
         EorW = DataGridView3.Item("EorW", Rowsel).Value
@@ -49,11 +49,11 @@ Partial Public Class MainWindow
         ' minute and second boxes and the N/S selection from the stored decimal value. The
         ' conversion below therefore reads those rewritten boxes, not the degree, minute and
         ' second cells loaded above.
-        lat2dec.Text = DataGridView3.Item("dlat", Rowsel).Value
+        lat2dec.Text = DataGridView3.Item("Dlat", Rowsel).Value
         ' Likewise, lon2dec_TextChanged replaces the longitude boxes and the E/W selection before
         ' they are read below.
-        lon2dec.Text = DataGridView3.Item("dlon", Rowsel).Value
-        site2TH.Text = DataGridView3.Item("towerheight", Rowsel).Value
+        lon2dec.Text = DataGridView3.Item("Dlon", Rowsel).Value
+        site2TH.Text = DataGridView3.Item("TowerHeight", Rowsel).Value
         site2ge.Text = DataGridView3.Item("GE", Rowsel).Value
         site2AMSL.Text = DataGridView3.Item("AMSL_", Rowsel).Value
 
@@ -129,6 +129,10 @@ Partial Public Class MainWindow
         AddorUpdateSite_A_Database(Sitename1.SelectedIndex, "Site Updated")
 
 
+    End Sub
+
+    Private Sub SiteBupdate_Click(sender As Object, e As EventArgs) Handles SiteBupdate.Click
+        AddorUpdateSite_B_Database(sitename2.SelectedIndex, "Site Updated")
     End Sub
 
     Private Sub DataGridView3_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView3.CellClick
@@ -345,7 +349,7 @@ Partial Public Class MainWindow
 
             ' An empty name never matches. VB's And evaluates both sides, so the grid cell is read
             ' either way.
-            If Sitename1.Text = DataGridView3.Item("Sitename", i).Value And Sitename1.Text <> "" Then
+            If Sitename1.Text = DataGridView3.Item("SiteName", i).Value And Sitename1.Text <> "" Then
                 sitea = True
                 siteaid = DataGridView3.Item("SiteID", i).Value
                 siteAname = DataGridView3.Item("SiteName", i).Value
@@ -357,7 +361,7 @@ Partial Public Class MainWindow
         i = 0
         While i < DataGridView3.RowCount And siteb = False  ' Until siteb has been found
 
-            If sitename2.Text = DataGridView3.Item("Sitename", i).Value And sitename2.Text <> "" Then
+            If sitename2.Text = DataGridView3.Item("SiteName", i).Value And sitename2.Text <> "" Then
                 siteb = True
                 siteidb = DataGridView3.Item("SiteID", i).Value
                 siteBname = DataGridView3.Item("SiteName", i).Value
@@ -374,19 +378,19 @@ Partial Public Class MainWindow
             Try
                 DataGridView4.Rows.Add()
 
-                DataGridView4.Item("siteIDA", rownum).Value = siteaid
-                DataGridView4.Item("siteAname", rownum).Value = siteAname
+                DataGridView4.Item("SiteIDA", rownum).Value = siteaid
+                DataGridView4.Item("SiteAName", rownum).Value = siteAname
                 DataGridView4.Item("RCA", rownum).Value = PathEquiment.RC_A
-                DataGridView4.Item("siteIDb", rownum).Value = siteidb
-                DataGridView4.Item("siteBname", rownum).Value = siteBname
+                DataGridView4.Item("SiteidB", rownum).Value = siteidb
+                DataGridView4.Item("SiteBName", rownum).Value = siteBname
                 DataGridView4.Item("RCB", rownum).Value = PathEquiment.RC_B
                 DataGridView4.Item("RadioType", rownum).Value = PathEquiment.RadioEquiment
                 DataGridView4.Item("Manufacture", rownum).Value = PathEquiment.Manufacture
                 DataGridView4.Item("Model", rownum).Value = PathEquiment.Model
-                DataGridView4.Item("txfreq", rownum).Value = PathEquiment.TXFreq
-                DataGridView4.Item("rxfreq", rownum).Value = PathEquiment.RXFreq
-                DataGridView4.Item("txchannel", rownum).Value = PathEquiment.TXChannel
-                DataGridView4.Item("rxchannel", rownum).Value = PathEquiment.RXChannel
+                DataGridView4.Item("TXFreq", rownum).Value = PathEquiment.TXFreq
+                DataGridView4.Item("RXFreq", rownum).Value = PathEquiment.RXFreq
+                DataGridView4.Item("TXChannel", rownum).Value = PathEquiment.TXChannel
+                DataGridView4.Item("RXChannel", rownum).Value = PathEquiment.RXChannel
                 DataGridView4.Item("Bandwidth", rownum).Value = PathEquiment.Bandwidth
                 DataGridView4.Item("ModulationType", rownum).Value = PathEquiment.TXModulation
                 DataGridView4.Item("DuplexSpacing", rownum).Value = PathEquiment.DuplexSpacing
@@ -398,16 +402,16 @@ Partial Public Class MainWindow
                 If PathEquiment.PolarV = True Then DataGridView4.Item("PolV", rownum).Value = True
                 If PathEquiment.ATPC = True Then DataGridView4.Item("ATPC", rownum).Value = True
                 DataGridView4.Item("TargetRSL", rownum).Value = PathEquiment.targetRSL
-                DataGridView4.Item("RadioATXPower", rownum).Value = PathEquiment.TXPowerA
+                DataGridView4.Item("RadioATXpower", rownum).Value = PathEquiment.TXPowerA
                 DataGridView4.Item("RadioAAntGain", rownum).Value = PathEquiment.AntGainA
-                DataGridView4.Item("RadioAAnttype", rownum).Value = PathEquiment.AntTypeA
+                DataGridView4.Item("RadioAAntType", rownum).Value = PathEquiment.AntTypeA
                 DataGridView4.Item("RadioAAntSize", rownum).Value = PathEquiment.AntSizeA
-                DataGridView4.Item("RadioAcableloss", rownum).Value = PathEquiment.CablelossA
+                DataGridView4.Item("RadioACableLoss", rownum).Value = PathEquiment.CablelossA
                 DataGridView4.Item("RadioBTXPower", rownum).Value = PathEquiment.TXPowerB
                 DataGridView4.Item("RadioBAntGain", rownum).Value = PathEquiment.AntGainB
-                DataGridView4.Item("RadioBAnttype", rownum).Value = PathEquiment.AntTypeB
+                DataGridView4.Item("RadioBAntType", rownum).Value = PathEquiment.AntTypeB
                 DataGridView4.Item("RadioBAntSize", rownum).Value = PathEquiment.AntSizeB
-                DataGridView4.Item("RadioBcableloss", rownum).Value = PathEquiment.CablelossB
+                DataGridView4.Item("RadioBCableLoss", rownum).Value = PathEquiment.CablelossB
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
@@ -466,6 +470,55 @@ Partial Public Class MainWindow
 
     Private Sub Map_Click(sender As Object, e As EventArgs) Handles Map.Click
         MsgBox("Still working on this detail not sure if it will call google earth or google maps or mapinfo or export a KML file ")
+    End Sub
+
+    ''' <summary>
+    ''' Takes the first ticked path back to the Main Window tab: its two sites are picked as a user
+    ''' would pick them, and its equipment goes into PathEquiment (Capacity, which the grid has not,
+    ''' stays).
+    ''' </summary>
+    Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
+        For Each row As DataGridViewRow In DataGridView4.Rows
+            If row.Cells("SEL").Value = True Then
+                Sitename1.SelectedIndex = Sitename1.Items.IndexOf(row.Cells("SiteAName").Value)
+                sitename2.SelectedIndex = sitename2.Items.IndexOf(row.Cells("SiteBName").Value)
+                PathEquiment.RC_A = row.Cells("RCA").Value
+                PathEquiment.RC_B = row.Cells("RCB").Value
+                PathEquiment.RadioEquiment = row.Cells("RadioType").Value
+                PathEquiment.Manufacture = row.Cells("Manufacture").Value
+                PathEquiment.Model = row.Cells("Model").Value
+                PathEquiment.TXFreq = row.Cells("TXFreq").Value
+                PathEquiment.RXFreq = row.Cells("RXFreq").Value
+                PathEquiment.TXChannel = row.Cells("TXChannel").Value
+                PathEquiment.RXChannel = row.Cells("RXChannel").Value
+                PathEquiment.Bandwidth = row.Cells("Bandwidth").Value
+                PathEquiment.TXModulation = row.Cells("ModulationType").Value
+                PathEquiment.DuplexSpacing = row.Cells("DuplexSpacing").Value
+                PathEquiment.RXSensitivity = row.Cells("ReceiverSensitivity").Value
+                PathEquiment.Fademargin = row.Cells("FadeMargin").Value
+                PathEquiment.PolarH = row.Cells("PolH").Value = True
+                PathEquiment.PolarV = row.Cells("PolV").Value = True
+                PathEquiment.ATPC = row.Cells("ATPC").Value = True
+                PathEquiment.targetRSL = row.Cells("TargetRSL").Value
+                PathEquiment.TXPowerA = row.Cells("RadioATXpower").Value
+                PathEquiment.AntGainA = row.Cells("RadioAAntGain").Value
+                PathEquiment.AntTypeA = row.Cells("RadioAAntType").Value
+                PathEquiment.AntSizeA = row.Cells("RadioAAntSize").Value
+                PathEquiment.CablelossA = row.Cells("RadioACableLoss").Value
+                PathEquiment.TXPowerB = row.Cells("RadioBTXPower").Value
+                PathEquiment.AntGainB = row.Cells("RadioBAntGain").Value
+                PathEquiment.AntTypeB = row.Cells("RadioBAntType").Value
+                PathEquiment.AntSizeB = row.Cells("RadioBAntSize").Value
+                PathEquiment.CablelossB = row.Cells("RadioBCableLoss").Value
+                TabControl1.SelectedTab = TabPage1
+                Exit Sub
+            End If
+        Next
+        MsgBox("Please tick the Select box of the path to use")
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click
+        AboutBox1.ShowDialog()
     End Sub
 
 

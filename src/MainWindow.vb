@@ -9,7 +9,7 @@ Imports System.Windows.Forms.VisualStyles.VisualStyleElement.TreeView
 Partial Public Class MainWindow
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         SiteFileName = My.MySettings.Default.SiteFileName ' Allow user to save Site Database and Equipment Database to any location on computer
@@ -182,8 +182,8 @@ Partial Public Class MainWindow
             Try
                 ' Both pickers get the same names in the same order, so a given index means the
                 ' same site in either list.
-                Sitename1.Items.Add(DataGridView3.Item("Sitename", I).Value)
-                sitename2.Items.Add(DataGridView3.Item("Sitename", I).Value)
+                Sitename1.Items.Add(DataGridView3.Item("SiteName", I).Value)
+                sitename2.Items.Add(DataGridView3.Item("SiteName", I).Value)
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
