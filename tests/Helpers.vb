@@ -33,6 +33,8 @@ Module Ui
         Dim done As New ManualResetEventSlim()
         Work.Add(Sub()
                      Try
+                         ' Each test starts with no path worked out, as the program does.
+                         MathFunctions.GoogleData = New GE_Point
                          test()
                      Catch ex As Exception
                          failure = ex

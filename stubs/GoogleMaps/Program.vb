@@ -38,10 +38,11 @@ Module Program
 
     Private Sub Answer(stream As NetworkStream)
         Dim reader As New StreamReader(stream, Encoding.ASCII)
-        Dim requestLine As String = reader.ReadLine()
+        Dim request As String() = If(reader.ReadLine(), "").Split(" "c)
+        If request.Length < 2 Then Return
         Do While reader.ReadLine() <> ""
         Loop
-        Dim url As New Uri(requestLine.Split(" "c)(1), UriKind.RelativeOrAbsolute)
+        Dim url As New Uri(request(1), UriKind.RelativeOrAbsolute)
         If Not url.IsAbsoluteUri Then url = New Uri(New Uri("http://localhost"), url)
         Dim query As String = Uri.UnescapeDataString(url.Query.TrimStart("?"c))
         Console.WriteLine(url.AbsolutePath & "?" & query)
