@@ -60,8 +60,11 @@ Module Program
                 contentType = "text/plain"
                 body = Encoding.ASCII.GetBytes("not found")
         End Select
+        ' The body ends where the connection closes. With a Content-Length, Mono keeps a small
+        ' response's connection until the caller closes the response, which the program never does,
+        ' and its third request to the same host waits for a free connection until it times out.
         Dim head As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Type: " & contentType & vbCrLf &
-            "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
+            "Connection: close" & vbCrLf & vbCrLf)
         stream.Write(head, 0, head.Length)
         stream.Write(body, 0, body.Length)
     End Sub
