@@ -21,7 +21,7 @@ Public Class SiteTests
     End Sub
 
     ''' <summary>Starts the program and adds Alpha (site A, on the hill's top) and Bravo (site B, 3' east of it).</summary>
-    Private Shared Function AddAlphaAndBravo() As List(Of String)
+    Friend Shared Function AddAlphaAndBravo() As List(Of String)
         Ui.Start()
         TypeSiteA("Alpha", 0, "30")
         Dim messages = Ui.Answer(DialogResult.OK, Sub() Ui.Click(Ui.Window.SiteAaddtodatabase))
