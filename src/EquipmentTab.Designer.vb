@@ -288,7 +288,7 @@ Partial Class EquipmentTab
         'TXPowerA
         '
         Me.TXPowerA.BackColor = System.Drawing.Color.Yellow
-        Me.TXPowerA.Location = New System.Drawing.Point(620, 20)
+        Me.TXPowerA.Location = New System.Drawing.Point(730, 20)
         Me.TXPowerA.Name = "TXPowerA"
         Me.TXPowerA.Size = New System.Drawing.Size(120, 22)
         Me.TXPowerA.TabIndex = 14
@@ -303,7 +303,7 @@ Partial Class EquipmentTab
         'AntGainA
         '
         Me.AntGainA.BackColor = System.Drawing.Color.Yellow
-        Me.AntGainA.Location = New System.Drawing.Point(620, 50)
+        Me.AntGainA.Location = New System.Drawing.Point(730, 50)
         Me.AntGainA.Name = "AntGainA"
         Me.AntGainA.Size = New System.Drawing.Size(120, 22)
         Me.AntGainA.TabIndex = 15
@@ -317,7 +317,7 @@ Partial Class EquipmentTab
         '
         'AntTypeA
         '
-        Me.AntTypeA.Location = New System.Drawing.Point(620, 80)
+        Me.AntTypeA.Location = New System.Drawing.Point(730, 80)
         Me.AntTypeA.Name = "AntTypeA"
         Me.AntTypeA.Size = New System.Drawing.Size(120, 22)
         Me.AntTypeA.TabIndex = 16
@@ -331,7 +331,7 @@ Partial Class EquipmentTab
         '
         'AntSizeA
         '
-        Me.AntSizeA.Location = New System.Drawing.Point(620, 110)
+        Me.AntSizeA.Location = New System.Drawing.Point(730, 110)
         Me.AntSizeA.Name = "AntSizeA"
         Me.AntSizeA.Size = New System.Drawing.Size(120, 22)
         Me.AntSizeA.TabIndex = 17
@@ -345,7 +345,7 @@ Partial Class EquipmentTab
         '
         'CablelossA
         '
-        Me.CablelossA.Location = New System.Drawing.Point(620, 140)
+        Me.CablelossA.Location = New System.Drawing.Point(730, 140)
         Me.CablelossA.Name = "CablelossA"
         Me.CablelossA.Size = New System.Drawing.Size(120, 22)
         Me.CablelossA.TabIndex = 18
@@ -360,7 +360,7 @@ Partial Class EquipmentTab
         'RC_A
         '
         Me.RC_A.BackColor = System.Drawing.Color.Yellow
-        Me.RC_A.Location = New System.Drawing.Point(620, 170)
+        Me.RC_A.Location = New System.Drawing.Point(730, 170)
         Me.RC_A.Name = "RC_A"
         Me.RC_A.Size = New System.Drawing.Size(120, 22)
         Me.RC_A.TabIndex = 19
@@ -375,7 +375,7 @@ Partial Class EquipmentTab
         'TXPowerB
         '
         Me.TXPowerB.BackColor = System.Drawing.Color.Yellow
-        Me.TXPowerB.Location = New System.Drawing.Point(620, 230)
+        Me.TXPowerB.Location = New System.Drawing.Point(730, 230)
         Me.TXPowerB.Name = "TXPowerB"
         Me.TXPowerB.Size = New System.Drawing.Size(120, 22)
         Me.TXPowerB.TabIndex = 20
@@ -390,7 +390,7 @@ Partial Class EquipmentTab
         'AntGainB
         '
         Me.AntGainB.BackColor = System.Drawing.Color.Yellow
-        Me.AntGainB.Location = New System.Drawing.Point(620, 260)
+        Me.AntGainB.Location = New System.Drawing.Point(730, 260)
         Me.AntGainB.Name = "AntGainB"
         Me.AntGainB.Size = New System.Drawing.Size(120, 22)
         Me.AntGainB.TabIndex = 21
@@ -404,7 +404,7 @@ Partial Class EquipmentTab
         '
         'AntTypeB
         '
-        Me.AntTypeB.Location = New System.Drawing.Point(620, 290)
+        Me.AntTypeB.Location = New System.Drawing.Point(730, 290)
         Me.AntTypeB.Name = "AntTypeB"
         Me.AntTypeB.Size = New System.Drawing.Size(120, 22)
         Me.AntTypeB.TabIndex = 22
@@ -418,7 +418,7 @@ Partial Class EquipmentTab
         '
         'AntSizeB
         '
-        Me.AntSizeB.Location = New System.Drawing.Point(620, 320)
+        Me.AntSizeB.Location = New System.Drawing.Point(730, 320)
         Me.AntSizeB.Name = "AntSizeB"
         Me.AntSizeB.Size = New System.Drawing.Size(120, 22)
         Me.AntSizeB.TabIndex = 23
@@ -432,7 +432,7 @@ Partial Class EquipmentTab
         '
         'CablelossB
         '
-        Me.CablelossB.Location = New System.Drawing.Point(620, 350)
+        Me.CablelossB.Location = New System.Drawing.Point(730, 350)
         Me.CablelossB.Name = "CablelossB"
         Me.CablelossB.Size = New System.Drawing.Size(120, 22)
         Me.CablelossB.TabIndex = 24
@@ -447,7 +447,7 @@ Partial Class EquipmentTab
         'RC_B
         '
         Me.RC_B.BackColor = System.Drawing.Color.Yellow
-        Me.RC_B.Location = New System.Drawing.Point(620, 380)
+        Me.RC_B.Location = New System.Drawing.Point(730, 380)
         Me.RC_B.Name = "RC_B"
         Me.RC_B.Size = New System.Drawing.Size(120, 22)
         Me.RC_B.TabIndex = 25
@@ -481,7 +481,7 @@ Partial Class EquipmentTab
         '
         'SaveButton
         '
-        Me.SaveButton.Location = New System.Drawing.Point(640, 440)
+        Me.SaveButton.Location = New System.Drawing.Point(750, 510)
         Me.SaveButton.Name = "SaveButton"
         Me.SaveButton.Size = New System.Drawing.Size(100, 30)
         Me.SaveButton.TabIndex = 29
@@ -492,7 +492,7 @@ Partial Class EquipmentTab
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(760, 480)
+        Me.ClientSize = New System.Drawing.Size(880, 560)
         Me.Controls.Add(Me.RadioEquimentLabel)
         Me.Controls.Add(Me.RadioEquiment)
         Me.Controls.Add(Me.ManufactureLabel)
