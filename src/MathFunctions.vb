@@ -70,7 +70,7 @@ Module MathFunctions
         Dim heightA As Double = G_P.GE(0) + G_P.towerheightA
         Dim heightB As Double = G_P.GE(last) + G_P.towerheightb
         For i As Integer = 0 To last
-            G_P.path(i) = heightA + (heightB - heightA) * G_P.distance(i) / Math.Max(G_P.distance(last), 1)
+            G_P.path(i) = heightA + (heightB - heightA) * G_P.distance(i) / G_P.distance(last)
         Next
     End Sub
 
@@ -87,7 +87,6 @@ Module MathFunctions
     Private Function FresnelRadius(i As Integer) As Double
         Dim D As Double = GoogleData.distance(GoogleData.NumberOfDatapoints - 1) / 1000
         Dim d1 As Double = GoogleData.distance(i) / 1000
-        If D <= 0 Then Return 0
         Return 17.32 * Math.Sqrt(d1 * (D - d1) / (PathEquiment.TXFreq * D))
     End Function
 
