@@ -94,6 +94,7 @@ Public Class MathFunctionsTests
                    FlatPath(3000)
                    MathFunctions.GoogleData.GE(10) = 40
                    MathFunctions.GoogleData.GE(50) = 250
+                   ' Point 100 is the one past B (3000 m gives points 0 to 99 and 100): not part of the ground.
                    MathFunctions.GoogleData.GE(100) = 10
                    MathFunctions.Min_Max(MathFunctions.GoogleData)
                    Assert.Equal(40, MathFunctions.GoogleData.MinHeight)
