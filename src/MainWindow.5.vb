@@ -342,22 +342,28 @@ Partial Public Class MainWindow
             End Try
 
 
-            ' Both lists are rebuilt in grid row order, skipping only the trailing new row, so a
-            ' list index equals the grid row index. Sitename1_SelectedIndexChanged depends on that
-            ' match.
-            Sitename1.Items.Clear()
-            sitename2.Items.Clear()
-            For index As Integer = 0 To DataGridView3.Rows.Count - 1 Step 1
-                If Not DataGridView3.Rows(index).IsNewRow Then
-                    Sitename1.Items.Add(DataGridView3.Item("SiteName", index).Value)
-                    sitename2.Items.Add(DataGridView3.Item("SiteName", index).Value)
-                End If
-            Next
+            RebuildSitePickers()
 
         End If
 
 
     End Sub
+
+    ''' <summary>
+    ''' Both lists are rebuilt in grid row order, skipping only the trailing new row, so a list
+    ''' index equals the grid row index. Sitename1_SelectedIndexChanged depends on that match.
+    ''' </summary>
+    Private Sub RebuildSitePickers()
+        Sitename1.Items.Clear()
+        sitename2.Items.Clear()
+        For index As Integer = 0 To DataGridView3.Rows.Count - 1 Step 1
+            If Not DataGridView3.Rows(index).IsNewRow Then
+                Sitename1.Items.Add(DataGridView3.Item("SiteName", index).Value)
+                sitename2.Items.Add(DataGridView3.Item("SiteName", index).Value)
+            End If
+        Next
+    End Sub
+
     Private Sub Lat1deg_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Lat1deg.KeyPress
         ' Enter (13) and Backspace (8) pass through. Any other key must be a digit, so the degree
         ' and minute boxes, which are read into Integer, never receive a decimal point.
@@ -459,7 +465,7 @@ Partial Public Class MainWindow
         Dim ewstring As String
         Dim index As Integer
         ' SelectedIndex is used directly as the grid row index. This relies on the list order
-        ' built in AddorUpdateSite_B_Database.
+        ' built in RebuildSitePickers.
         index = Sitename1.SelectedIndex
 
 

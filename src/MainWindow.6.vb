@@ -322,6 +322,7 @@ Partial Public Class MainWindow
 
                     MessageBox.Show(ex.Message)
                 End Try
+                RebuildSitePickers()
             End If
 
 
@@ -473,48 +474,47 @@ Partial Public Class MainWindow
     End Sub
 
     ''' <summary>
-    ''' Takes the first ticked path back to the Main Window tab: its two sites are picked as a user
-    ''' would pick them, and its equipment goes into PathEquiment (Capacity, which the grid has not,
-    ''' stays).
+    ''' Takes the path row the user clicked back to the Main Window tab: its two sites are picked as
+    ''' a user would pick them, and its equipment goes into PathEquiment (Capacity, which the grid
+    ''' has not, stays).
     ''' </summary>
     Private Sub OK_Click(sender As Object, e As EventArgs) Handles OK.Click
-        For Each row As DataGridViewRow In DataGridView4.Rows
-            If row.Cells("SEL").Value = True Then
-                Sitename1.SelectedIndex = Sitename1.Items.IndexOf(row.Cells("SiteAName").Value)
-                sitename2.SelectedIndex = sitename2.Items.IndexOf(row.Cells("SiteBName").Value)
-                PathEquiment.RC_A = row.Cells("RCA").Value
-                PathEquiment.RC_B = row.Cells("RCB").Value
-                PathEquiment.RadioEquiment = row.Cells("RadioType").Value
-                PathEquiment.Manufacture = row.Cells("Manufacture").Value
-                PathEquiment.Model = row.Cells("Model").Value
-                PathEquiment.TXFreq = row.Cells("TXFreq").Value
-                PathEquiment.RXFreq = row.Cells("RXFreq").Value
-                PathEquiment.TXChannel = row.Cells("TXChannel").Value
-                PathEquiment.RXChannel = row.Cells("RXChannel").Value
-                PathEquiment.Bandwidth = row.Cells("Bandwidth").Value
-                PathEquiment.TXModulation = row.Cells("ModulationType").Value
-                PathEquiment.DuplexSpacing = row.Cells("DuplexSpacing").Value
-                PathEquiment.RXSensitivity = row.Cells("ReceiverSensitivity").Value
-                PathEquiment.Fademargin = row.Cells("FadeMargin").Value
-                PathEquiment.PolarH = row.Cells("PolH").Value = True
-                PathEquiment.PolarV = row.Cells("PolV").Value = True
-                PathEquiment.ATPC = row.Cells("ATPC").Value = True
-                PathEquiment.targetRSL = row.Cells("TargetRSL").Value
-                PathEquiment.TXPowerA = row.Cells("RadioATXpower").Value
-                PathEquiment.AntGainA = row.Cells("RadioAAntGain").Value
-                PathEquiment.AntTypeA = row.Cells("RadioAAntType").Value
-                PathEquiment.AntSizeA = row.Cells("RadioAAntSize").Value
-                PathEquiment.CablelossA = row.Cells("RadioACableLoss").Value
-                PathEquiment.TXPowerB = row.Cells("RadioBTXPower").Value
-                PathEquiment.AntGainB = row.Cells("RadioBAntGain").Value
-                PathEquiment.AntTypeB = row.Cells("RadioBAntType").Value
-                PathEquiment.AntSizeB = row.Cells("RadioBAntSize").Value
-                PathEquiment.CablelossB = row.Cells("RadioBCableLoss").Value
-                TabControl1.SelectedTab = TabPage1
-                Exit Sub
-            End If
-        Next
-        MsgBox("Please tick the Select box of the path to use")
+        Dim row As DataGridViewRow = DataGridView4.CurrentRow
+        If row Is Nothing OrElse row.IsNewRow Then
+            MsgBox("Please select the path to use")
+            Exit Sub
+        End If
+        Sitename1.SelectedIndex = Sitename1.Items.IndexOf(row.Cells("SiteAName").Value)
+        sitename2.SelectedIndex = sitename2.Items.IndexOf(row.Cells("SiteBName").Value)
+        PathEquiment.RC_A = row.Cells("RCA").Value
+        PathEquiment.RC_B = row.Cells("RCB").Value
+        PathEquiment.RadioEquiment = row.Cells("RadioType").Value
+        PathEquiment.Manufacture = row.Cells("Manufacture").Value
+        PathEquiment.Model = row.Cells("Model").Value
+        PathEquiment.TXFreq = row.Cells("TXFreq").Value
+        PathEquiment.RXFreq = row.Cells("RXFreq").Value
+        PathEquiment.TXChannel = row.Cells("TXChannel").Value
+        PathEquiment.RXChannel = row.Cells("RXChannel").Value
+        PathEquiment.Bandwidth = row.Cells("Bandwidth").Value
+        PathEquiment.TXModulation = row.Cells("ModulationType").Value
+        PathEquiment.DuplexSpacing = row.Cells("DuplexSpacing").Value
+        PathEquiment.RXSensitivity = row.Cells("ReceiverSensitivity").Value
+        PathEquiment.Fademargin = row.Cells("FadeMargin").Value
+        PathEquiment.PolarH = row.Cells("PolH").Value = True
+        PathEquiment.PolarV = row.Cells("PolV").Value = True
+        PathEquiment.ATPC = row.Cells("ATPC").Value = True
+        PathEquiment.targetRSL = row.Cells("TargetRSL").Value
+        PathEquiment.TXPowerA = row.Cells("RadioATXpower").Value
+        PathEquiment.AntGainA = row.Cells("RadioAAntGain").Value
+        PathEquiment.AntTypeA = row.Cells("RadioAAntType").Value
+        PathEquiment.AntSizeA = row.Cells("RadioAAntSize").Value
+        PathEquiment.CablelossA = row.Cells("RadioACableLoss").Value
+        PathEquiment.TXPowerB = row.Cells("RadioBTXPower").Value
+        PathEquiment.AntGainB = row.Cells("RadioBAntGain").Value
+        PathEquiment.AntTypeB = row.Cells("RadioBAntType").Value
+        PathEquiment.AntSizeB = row.Cells("RadioBAntSize").Value
+        PathEquiment.CablelossB = row.Cells("RadioBCableLoss").Value
+        TabControl1.SelectedTab = TabPage1
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click

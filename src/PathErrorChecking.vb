@@ -1,11 +1,12 @@
 Module PathErrorchecking
     ''' <summary>
-    ''' DataGridView1 is cleared here but DataGridView2 is not. Only the first loop fills
+    ''' DataGridView1 and DataGridView2 are both cleared here. Only the first loop fills
     ''' DataGridView2, with one row per checked point. DataGridView1 gets only the reported
     ''' violations.
     ''' </summary>
     Sub DoWeHaveAPath(ByRef googledata As GE_Point)
         MainWindow.DataGridView1.Rows.Clear() 'Clear data grid
+        MainWindow.DataGridView2.Rows.Clear()
 
         Dim PathViolation As Boolean = False
         Dim GEViolation As Boolean = False

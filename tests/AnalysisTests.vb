@@ -41,6 +41,8 @@ Public Class AnalysisTests
         Ui.Run(Sub()
                    PrepareAcrossTheHill(300, 300)
                    Dim w As MainWindow = Ui.Window
+                   ' Run twice: the second run's figures, points and rows replace the first's.
+                   RunAnalysis()
                    Assert.Empty(RunAnalysis())
                    Dim shown = {w.pathlength, w.pathloss, w.AZMAtoB, w.AZMBtoA, w.MaxGroundCurve, w.site1ge, w.site2ge, w.site1AMSL, w.site2AMSL,
                                 w.site1dt, w.site2dt, w.unfadedRXLevel, w.RXThreshold, w.LinkMargin, w.SiteFreq1, w.FresnelZone}.Select(Function(box) box.Text)

@@ -93,15 +93,16 @@ Public Class PathTests
     End Sub
 
     <Fact>
-    Sub OKTakesTheTickedPathBackForAnalysis()
+    Sub OKTakesTheClickedPathBackForAnalysis()
         Ui.Run(Sub()
                    AddPath()
                    Dim w As MainWindow = Ui.Window
                    w.TabControl1.SelectedTab = w.TabPage3
-                   Assert.Equal({"Please tick the Select box of the path to use"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(w.OK)))
+                   w.DataGridView4.CurrentCell = w.DataGridView4(2, 1)
+                   Assert.Equal({"Please select the path to use"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(w.OK)))
                    Assert.Same(w.TabPage3, w.TabControl1.SelectedTab)
                    MathFunctions.PathEquiment = New SiteEquiment With {.Capacity = 77}
-                   w.DataGridView4.Item("SEL", 0).Value = True
+                   w.DataGridView4.CurrentCell = w.DataGridView4(2, 0)
                    Ui.Click(w.OK)
                    Dim taken As SiteEquiment = MathFunctions.PathEquiment
                    SetEquipment()

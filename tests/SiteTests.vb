@@ -92,14 +92,22 @@ Public Class SiteTests
         Ui.Run(Sub()
                    AddAlphaAndBravo()
                    Dim w As MainWindow = Ui.Window
+                   TypeSiteA("Delta", 1, "20")
+                   Ui.Answer(DialogResult.OK, Sub() Ui.Click(w.SiteAaddtodatabase))
                    Dim before = SiteRows()
                    w.DataGridView3.CurrentCell = w.DataGridView3(0, 0)
                    Ui.Answer(DialogResult.No, Sub() Ui.Click(w.DeleteSite))
                    Assert.Equal(before, SiteRows())
-                   Assert.Equal(3, SiteFile().Length)
+                   Assert.Equal(4, SiteFile().Length)
                    Ui.Answer(DialogResult.Yes, Sub() Ui.Click(w.DeleteSite))
-                   Assert.Equal({before(1)}, SiteRows())
-                   Assert.Equal({Header, before(1)}, SiteFile())
+                   Assert.Equal(before.Skip(1), SiteRows())
+                   Assert.Equal({Header}.Concat(before.Skip(1)), SiteFile())
+                   ' The pickers follow the grid: the second name is Delta's row, on either side.
+                   Assert.Equal({"Bravo", "Delta"}, w.Sitename1.Items.Cast(Of String))
+                   Assert.Equal({"Bravo", "Delta"}, w.sitename2.Items.Cast(Of String))
+                   w.Sitename1.SelectedIndex = 1
+                   w.sitename2.SelectedIndex = 1
+                   Assert.Equal({"75", "1", "75", "1"}, {w.lon1deg.Text, w.lon1min.Text, w.lon2deg.Text, w.lon2min.Text})
                End Sub)
     End Sub
 
