@@ -302,12 +302,7 @@ Partial Public Class MainWindow
 
             ' Both site pickers are rebuilt from the grid, so they list the same names, including
             ' a site just added or renamed.
-            Sitename1.Items.Clear()
-            sitename2.Items.Clear()
-            For I As Integer = 0 To DataGridView3.Rows.Count - 2
-                Sitename1.Items.Add(DataGridView3.Item("SiteName", I).Value)
-                sitename2.Items.Add(DataGridView3.Item("SiteName", I).Value)
-            Next
+            RebuildSitePickers()
 
         End If
     End Sub
