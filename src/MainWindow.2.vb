@@ -375,8 +375,8 @@ Partial Public Class MainWindow
         Dim Googlestreetmap As String
         i = DataGridView1.CurrentCell.RowIndex
 
-        ' RowIndex −1 is the header row.
-        If Not e.RowIndex = -1 Then
+        ' RowIndex −1 is the header row. It and the blank new row hold no point.
+        If Not e.RowIndex = -1 AndAlso Not DataGridView1.Rows(e.RowIndex).IsNewRow Then
             ' Columns are read by position: 0 is the data point, 1 latitude, 2 longitude.
             GoogleData.Workingdatapoint = DataGridView1.Rows(e.RowIndex).Cells(0).Value.ToString()
 

@@ -112,6 +112,7 @@ Partial Public Class MainWindow
             MessageBox.Show("Please Pick a East or West Hemisphere")
             flagA = False
         End If
+        If flagA = False Then Exit Sub
         ' Degrees, minutes and seconds become decimal degrees. For example, 40° 30' 36" gives 40 +
         ' 30/60 + 36/3600 = 40.51.
         MathFunctions.lat1 = CDbl(Lat1deg.Text) + CDbl(Lat1Min.Text) / 60 + CDbl(lat1sec.Text) / 3600

@@ -18,8 +18,8 @@ Partial Public Class MainWindow
         Dim file As IO.StreamReader
         Dim site2ns As Char
         ' True means every input passed so far. Each failed check clears it and still lets the
-        ' remaining checks show their messages. It gates only the grid and file updates; the
-        ' conversion and elevation lookup below run either way.
+        ' remaining checks show their messages. After the hemisphere checks the method stops if it
+        ' is cleared, so nothing is converted, looked up, added or saved.
         Dim neg As Boolean = True
         Dim url As String
         Dim site2 As String = ""
@@ -115,6 +115,7 @@ Partial Public Class MainWindow
             MessageBox.Show("Please Pick a East or West Hemisphere")
             neg = False
         End If
+        If neg = False Then Exit Sub
 
         ''calculating the decimals for each lat and lon
         MathFunctions.lat2 = lat2deg.Text + lat2min.Text / 60 + lat2sec.Text / 3600

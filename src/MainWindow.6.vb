@@ -147,8 +147,8 @@ Partial Public Class MainWindow
 
         RowSel = DataGridView3.CurrentCell.RowIndex
 
-        ' Clicks on the column header report row -1 and load no map.
-        If e.RowIndex <> -1 Then ' Header row is -1
+        ' Clicks on the column header report row -1 and load no map, nor do clicks on the blank new row.
+        If e.RowIndex <> -1 AndAlso Not DataGridView3.Rows(e.RowIndex).IsNewRow Then ' Header row is -1
 
 
 
@@ -196,7 +196,7 @@ Partial Public Class MainWindow
         Dim RowSel As Integer
 
 
-        If DataGridView3.CurrentRow.Index >= 0 Then
+        If DataGridView3.CurrentRow.Index >= 0 AndAlso Not DataGridView3.CurrentRow.IsNewRow Then
 
             RowSel = DataGridView3.CurrentRow.Index
             Dim result As DialogResult
@@ -429,7 +429,7 @@ Partial Public Class MainWindow
     Private Sub Delete_Click(sender As Object, e As EventArgs) Handles Delete.Click
         Dim RowSel As Integer
 
-        If DataGridView4.CurrentRow.Index >= 0 Then
+        If DataGridView4.CurrentRow.Index >= 0 AndAlso Not DataGridView4.CurrentRow.IsNewRow Then
 
             RowSel = DataGridView4.CurrentRow.Index
             Dim result As DialogResult

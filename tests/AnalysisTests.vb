@@ -128,11 +128,17 @@ Public Class AnalysisTests
     Sub ClickOnAWarningShowsThatPoint()
         Ui.Run(Sub()
                    PrepareAcrossTheHill(10, 10)
-                   RunAnalysis()
                    Dim w As MainWindow = Ui.Window
+                   ' Before any analysis only the blank new row is there: a click on it loads nothing.
+                   w.DataGridView1.CurrentCell = w.DataGridView1(0, 0)
+                   Dim asked As Integer = Ui.Urls.Count
+                   Ui.Raise(w.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
+                   Assert.Equal(asked, Ui.Urls.Count)
+                   Assert.Null(w.PictureBox2.Image)
+                   RunAnalysis()
                    Dim row As DataGridViewRow = w.DataGridView1.Rows(0)
                    w.DataGridView1.CurrentCell = row.Cells(0)
-                   Dim asked As Integer = Ui.Urls.Count
+                   asked = Ui.Urls.Count
                    Ui.Raise(w.DataGridView1, "OnCellClick", New DataGridViewCellEventArgs(0, 0))
                    Dim centre As String = "center=" & row.Cells(1).Value & "," & row.Cells(2).Value & "&"
                    Assert.Equal(2, Ui.Urls.Skip(asked).Count(Function(u) u.Contains(centre)))

@@ -72,6 +72,10 @@ Public Class PathTests
                    Ui.Answer(DialogResult.Yes, Sub() Ui.Click(w.Delete))
                    Assert.Empty(PathRows())
                    Assert.Equal({added(0)}, PathFile())
+                   ' Only the blank new row is left, and it is current: nothing is asked.
+                   w.DataGridView4.CurrentCell = w.DataGridView4(2, 0)
+                   Assert.Empty(Ui.Answer(DialogResult.Yes, Sub() Ui.Click(w.Delete)))
+                   Assert.Equal({added(0)}, PathFile())
                End Sub)
     End Sub
 

@@ -57,13 +57,17 @@ Public Class SiteTests
     End Sub
 
     <Fact>
-    Sub AnEmptyNameOrBoxAddsNothing()
+    Sub AnEmptyBoxShowsItsMessageAndAddsNothing()
         Ui.Run(Sub()
                    Ui.Start()
-                   TypeSiteA("", 0, "30")
-                   Assert.Equal({"Please Name your Site"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(Ui.Window.SiteAaddtodatabase)))
-                   TypeSiteB("Bravo", 57, "")
-                   Assert.Equal({"Site B Tower Height box needs a value"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(Ui.Window.SiteBAddtoDatabase)))
+                   Dim asked As Integer = Ui.Urls.Count
+                   TypeSiteA("Alpha", 0, "30")
+                   Ui.Window.lon1sec.Text = ""
+                   Assert.Equal({"Site A longitude Sec box needs a value"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(Ui.Window.SiteAaddtodatabase)))
+                   TypeSiteB("Charlie", 57, "40")
+                   Ui.Window.lat2deg.Text = ""
+                   Assert.Equal({"Site B latitude Deg box needs a value"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(Ui.Window.SiteBAddtoDatabase)))
+                   Assert.Equal(asked, Ui.Urls.Count)
                    Assert.Empty(SiteRows())
                    Assert.Equal({Header}, SiteFile())
                End Sub)
@@ -95,6 +99,9 @@ Public Class SiteTests
                    TypeSiteA("Delta", 1, "20")
                    Ui.Answer(DialogResult.OK, Sub() Ui.Click(w.SiteAaddtodatabase))
                    Dim before = SiteRows()
+                   w.DataGridView3.CurrentCell = w.DataGridView3(0, w.DataGridView3.NewRowIndex)
+                   Assert.Empty(Ui.Answer(DialogResult.Yes, Sub() Ui.Click(w.DeleteSite)))
+                   Assert.Equal(before, SiteRows())
                    w.DataGridView3.CurrentCell = w.DataGridView3(0, 0)
                    Ui.Answer(DialogResult.No, Sub() Ui.Click(w.DeleteSite))
                    Assert.Equal(before, SiteRows())
@@ -150,8 +157,13 @@ Public Class SiteTests
                    AddAlphaAndBravo()
                    Dim w As MainWindow = Ui.Window
                    w.RBsitemapRoadmap.Checked = True
-                   w.DataGridView3.CurrentCell = w.DataGridView3(0, 1)
                    w.PictureBox4.Image = Nothing
+                   Dim asked As Integer = Ui.Urls.Count
+                   w.DataGridView3.CurrentCell = w.DataGridView3(0, 2)
+                   Ui.Raise(w.DataGridView3, "OnCellClick", New DataGridViewCellEventArgs(0, 2))
+                   Assert.Equal(asked, Ui.Urls.Count)
+                   Assert.Null(w.PictureBox4.Image)
+                   w.DataGridView3.CurrentCell = w.DataGridView3(0, 1)
                    Ui.Raise(w.DataGridView3, "OnCellClick", New DataGridViewCellEventArgs(0, 1))
                    Assert.StartsWith("http://maps.googleapis.com/maps/api/staticmap?center=45,-74.95&", Ui.Urls.Last())
                    Assert.EndsWith("&maptype=roadmap", Ui.Urls.Last())
