@@ -75,7 +75,7 @@ Public Class Google
             '
             For j = k To m - 2
                 ' 0 to 44, then 45 to 87
-                q = q & G_P.lat_array(j) & "," & G_P.lon_array(j) & "|"
+                q = q & G_P.lat_array(j).ToString(CultureInfo.InvariantCulture) & "," & G_P.lon_array(j).ToString(CultureInfo.InvariantCulture) & "|"
                 'settup inital request q, uses k as starting value/loop value and M as end value
 
             Next
@@ -83,7 +83,7 @@ Public Class Google
             ' After the For loop j is m - 1, one past the last value used, so this adds the
             ' batch's last point without a trailing separator. The first batch sends points 0 to
             ' 44.
-            q = q & G_P.lat_array(j) & "," & G_P.lon_array(j)
+            q = q & G_P.lat_array(j).ToString(CultureInfo.InvariantCulture) & "," & G_P.lon_array(j).ToString(CultureInfo.InvariantCulture)
             'need to do this because the for statement will be filled
             ' i (from before) will equal q, so there needs to be an exception for this
 
@@ -95,6 +95,7 @@ Public Class Google
             Dim response As System.Net.WebResponse = request.GetResponse()
             reader = New System.IO.StreamReader(response.GetResponseStream())
             contents = reader.ReadToEnd()
+            reader.Close()
 
             'google requ qest has started and this section signifies that we have recieved data back and put it into contents
 
@@ -126,16 +127,17 @@ Public Class Google
 
 
                 If expr.Contains("</elevation") Then
-                    G_P.GE(Array_spot) = Strings.Left(sPass(m), 8)
+                    G_P.GE(Array_spot) = Double.Parse(Strings.Left(sPass(m), 8), CultureInfo.InvariantCulture)
                     Array_spot = Array_spot + 1
                 End If
 
 
                 If expr.Contains("</resolution") Then
                     Dim e_rror As Integer
-                    ' The 8-character prefix converts implicitly to Integer, so a non-numeric
-                    ' prefix throws. Any resolution above 11 is stored as 15.
-                    e_rror = Strings.Left(sPass(m), 8)
+                    ' The 8-character prefix is read with "." as its decimal point, whatever the
+                    ' culture, and rounded to Integer, so a non-numeric prefix throws. Any
+                    ' resolution above 11 is stored as 15.
+                    e_rror = Double.Parse(Strings.Left(sPass(m), 8), CultureInfo.InvariantCulture)
 
                     If e_rror > 11 Then
                         G_P.GE_Error(Array_spot - 1) = 15
@@ -167,18 +169,19 @@ Public Class Google
         For j = k To G_P.NumberOfDatapoints - 1
             ' from the first point no batch has sent, to the last
 
-            q = q & G_P.lat_array(j) & "," & G_P.lon_array(j) & "|" & ""
+            q = q & G_P.lat_array(j).ToString(CultureInfo.InvariantCulture) & "," & G_P.lon_array(j).ToString(CultureInfo.InvariantCulture) & "|" & ""
         Next
 
         ' j is now NumberOfDatapoints, so lat_array and lon_array need NumberOfDatapoints + 1
         ' entries.
-        q = q & G_P.lat_array(j) & "," & G_P.lon_array(j)
+        q = q & G_P.lat_array(j).ToString(CultureInfo.InvariantCulture) & "," & G_P.lon_array(j).ToString(CultureInfo.InvariantCulture)
 
         'getting google to return elevations
         Dim request2 As System.Net.WebRequest = System.Net.WebRequest.Create(q)
         Dim response2 As System.Net.WebResponse = request2.GetResponse()
         reader = New System.IO.StreamReader(response2.GetResponseStream())
         contents = reader.ReadToEnd()
+        reader.Close()
         contents = contents.Replace("</ElevationResponse>", "")
         sPass = Split(contents, ">")
 
@@ -188,14 +191,14 @@ Public Class Google
             expr = sPass(m)
 
             If expr.Contains("</elevation") Then
-                G_P.GE(Array_spot) = Strings.Left(sPass(m), 8)
+                G_P.GE(Array_spot) = Double.Parse(Strings.Left(sPass(m), 8), CultureInfo.InvariantCulture)
                 Array_spot = Array_spot + 1
             End If
 
 
             If expr.Contains("</resolution") Then
                 Dim e_rror As Integer
-                e_rror = Strings.Left(sPass(m), 8)
+                e_rror = Double.Parse(Strings.Left(sPass(m), 8), CultureInfo.InvariantCulture)
 
                 If e_rror > 11 Then
                     G_P.GE_Error(Array_spot - 1) = 15
@@ -218,27 +221,38 @@ Public Class Google
         ' nearest the midpoint.
         Middle = Distance_meters / 30 / 2
 
-        Google_map_URL = "http://maps.googleapis.com/maps/api/staticmap?center=" & G_P.lat_array(Middle) & "," & G_P.lon_array(Middle) & "&size=640x640"
+        Google_map_URL = "http://maps.googleapis.com/maps/api/staticmap?center=" & G_P.lat_array(Middle).ToString(CultureInfo.InvariantCulture) & "," & G_P.lon_array(Middle).ToString(CultureInfo.InvariantCulture) & "&size=640x640"
 
 
-        Google_map_URL = Google_map_URL & " &markers=color:blue%7Clabel:A%7C" & lat1 & "," & lon1
-        Google_map_URL = Google_map_URL & " &markers=color:blue%7Clabel:B%7C" & lat2 & "," & lon2
+        Google_map_URL = Google_map_URL & "&markers=color:blue%7Clabel:A%7C" & lat1.ToString(CultureInfo.InvariantCulture) & "," & lon1.ToString(CultureInfo.InvariantCulture)
+        Google_map_URL = Google_map_URL & "&markers=color:blue%7Clabel:B%7C" & lat2.ToString(CultureInfo.InvariantCulture) & "," & lon2.ToString(CultureInfo.InvariantCulture)
 
-        ' These tests are not exclusive. Under 2000 m all ten Zoom values are appended, 19000 m
-        ' gets only Zoom=17, and 20000 m or more gets none.
-        If Distance_meters < 2000 Then Google_map_URL = Google_map_URL & "&Zoom=8"
-        If Distance_meters < 4000 Then Google_map_URL = Google_map_URL & "&Zoom=9"
-        If Distance_meters < 6000 Then Google_map_URL = Google_map_URL & "&Zoom=10"
-        If Distance_meters < 8000 Then Google_map_URL = Google_map_URL & "&Zoom=11"
-        If Distance_meters < 10000 Then Google_map_URL = Google_map_URL & "&Zoom=12"
-        If Distance_meters < 12000 Then Google_map_URL = Google_map_URL & "&Zoom=13"
-        If Distance_meters < 14000 Then Google_map_URL = Google_map_URL & "&Zoom=14"
-        If Distance_meters < 16000 Then Google_map_URL = Google_map_URL & "&Zoom=15"
-        If Distance_meters < 18000 Then Google_map_URL = Google_map_URL & "&Zoom=16"
-        If Distance_meters < 20000 Then Google_map_URL = Google_map_URL & "&Zoom=17"
+        ' One Zoom value a path, the closest for the shortest: under 2000 m gets Zoom=17, each
+        ' further 2000 m one step less, and 18000 m or more Zoom=8.
+        If Distance_meters < 2000 Then
+            Google_map_URL = Google_map_URL & "&Zoom=17"
+        ElseIf Distance_meters < 4000 Then
+            Google_map_URL = Google_map_URL & "&Zoom=16"
+        ElseIf Distance_meters < 6000 Then
+            Google_map_URL = Google_map_URL & "&Zoom=15"
+        ElseIf Distance_meters < 8000 Then
+            Google_map_URL = Google_map_URL & "&Zoom=14"
+        ElseIf Distance_meters < 10000 Then
+            Google_map_URL = Google_map_URL & "&Zoom=13"
+        ElseIf Distance_meters < 12000 Then
+            Google_map_URL = Google_map_URL & "&Zoom=12"
+        ElseIf Distance_meters < 14000 Then
+            Google_map_URL = Google_map_URL & "&Zoom=11"
+        ElseIf Distance_meters < 16000 Then
+            Google_map_URL = Google_map_URL & "&Zoom=10"
+        ElseIf Distance_meters < 18000 Then
+            Google_map_URL = Google_map_URL & "&Zoom=9"
+        Else
+            Google_map_URL = Google_map_URL & "&Zoom=8"
+        End If
 
 
-        Google_map_URL = Google_map_URL & "&path=color:0x0000ff|weight:5|" & lat1 & "," & lon1 & "|" & lat2 & "," & lon2
+        Google_map_URL = Google_map_URL & "&path=color:0x0000ff|weight:5|" & lat1.ToString(CultureInfo.InvariantCulture) & "," & lon1.ToString(CultureInfo.InvariantCulture) & "|" & lat2.ToString(CultureInfo.InvariantCulture) & "," & lon2.ToString(CultureInfo.InvariantCulture)
 
         ' Any maptype outside 1 to 4 leaves GoogleMapUrlFinal empty, and that empty URL is what
         ' gets downloaded.

@@ -17,14 +17,14 @@ Partial Public Class MainWindow
         Dim GroundAmsl_1 As Double
         Dim GroundAmsl_3 As Double
 
-        ' Both coordinate checks always run, so both messages can appear. Any failure sets Alarm
-        ' and stops all calculation.
-        If Lat1deg.Text <> "" And Lat1Min.Text <> "" And lat1sec.Text <> "" And lon1deg.Text <> "" And lon1min.Text <> "" And lon1sec.Text <> "" Then
+        ' Both coordinate checks always run, so both messages can appear. A box that is empty or
+        ' not a number fails its check, and any failure sets Alarm and stops all calculation.
+        If IsNumeric(Lat1deg.Text) And IsNumeric(Lat1Min.Text) And IsNumeric(lat1sec.Text) And IsNumeric(lon1deg.Text) And IsNumeric(lon1min.Text) And IsNumeric(lon1sec.Text) Then
         Else
             Alarm = True
             MsgBox("Please check Site A Coordinates ")
         End If
-        If lat2deg.Text <> "" And lat2min.Text <> "" And lat2sec.Text <> "" And lon2deg.Text <> "" And lon2min.Text <> "" And lon2sec.Text <> "" Then
+        If IsNumeric(lat2deg.Text) And IsNumeric(lat2min.Text) And IsNumeric(lat2sec.Text) And IsNumeric(lon2deg.Text) And IsNumeric(lon2min.Text) And IsNumeric(lon2sec.Text) Then
         Else
             Alarm = True
             MsgBox("Please check Site B Coordinates ")
@@ -149,9 +149,9 @@ Partial Public Class MainWindow
                 site2ge.Text = GoogleData.GE(GoogleData.NumberOfDatapoints - 1)
 
                 tempA = PathEquiment.RC_A
-                ' Site B's height is lowered by that bulge before the AMSL values and tilt angles
-                ' are worked out.
-                tempB = PathEquiment.RC_B - d2
+                ' The bulge is shown only: each site's AMSL is its own ground plus its antenna
+                ' height, and the tilt angles follow from those two heights.
+                tempB = PathEquiment.RC_B
 
                 A_ANT_RC.Text = PathEquiment.RC_A
                 B_ANT_RC.Text = PathEquiment.RC_B
@@ -380,23 +380,27 @@ Partial Public Class MainWindow
             ' Columns are read by position: 0 is the data point, 1 latitude, 2 longitude.
             GoogleData.Workingdatapoint = DataGridView1.Rows(e.RowIndex).Cells(0).Value.ToString()
 
-            googlelat = DataGridView1.Rows(e.RowIndex).Cells(1).Value.ToString()
+            googlelat = CDbl(DataGridView1.Rows(e.RowIndex).Cells(1).Value).ToString(CultureInfo.InvariantCulture)
 
-            googlelon = DataGridView1.Rows(e.RowIndex).Cells(2).Value.ToString()
+            googlelon = CDbl(DataGridView1.Rows(e.RowIndex).Cells(2).Value).ToString(CultureInfo.InvariantCulture)
             Dim fil As String
             Googlestreetmap = "http://maps.googleapis.com/maps/api/staticmap?center=" & googlelat & "," & googlelon & "&size=640x640"
-            Googlestreetmap = Googlestreetmap & " &markers=color:blue%7Clabel:P%7C" & googlelat & "," & googlelon
+            Googlestreetmap = Googlestreetmap & "&markers=color:blue%7Clabel:P%7C" & googlelat & "," & googlelon
             Googlestreetmap = Googlestreetmap & "&Zoom=17"
 
             fil = ""
 
             fil = Googlestreetmap & "&maptype=terrain"
             ' The downloads are synchronous and block the form until both images arrive. A failed
-            ' request throws here.
-            PictureBox2.Image = New Bitmap(New MemoryStream(New WebClient().DownloadData(fil)))
+            ' request shows its message, and the chart below still moves to the point.
+            Try
+                PictureBox2.Image = New Bitmap(New MemoryStream(New WebClient().DownloadData(fil)))
 
-            fil = Googlestreetmap & "&maptype=satellite"
-            PictureBox3.Image = New Bitmap(New MemoryStream(New WebClient().DownloadData(fil)))
+                fil = Googlestreetmap & "&maptype=satellite"
+                PictureBox3.Image = New Bitmap(New MemoryStream(New WebClient().DownloadData(fil)))
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
 
 
             ' Runs after Workingdatapoint is set, so the chart uses the clicked row.

@@ -20,8 +20,8 @@ Partial Public Class MainWindow
 		Dim StrURL As String
 		
 		'Retrieve Lat Lon A from Popped Form: This is the same as File New All otherwise
-		atlA = CStr(MathFunctions.lat1)
-		lonA = CStr(MathFunctions.lon1)
+		atlA = MathFunctions.lat1.ToString(CultureInfo.InvariantCulture)
+		lonA = MathFunctions.lon1.ToString(CultureInfo.InvariantCulture)
 		
 		' ********Make chart form Google Data*********
 		
@@ -30,7 +30,7 @@ Partial Public Class MainWindow
 		' Start to build URL Point A
 		StrURL = "http://maps.googleapis.com/maps/api/staticmap?center=" + atlA + "," + lonA + "&size=640x640"
 		
-		StrURL = StrURL + " &" _
+		StrURL = StrURL + "&" _
 				+ "markers=color:blue%7Clabel:A%7C" + atlA + "," + lonA
 		StrURL = StrURL + "&Zoom=17"
 		
@@ -44,13 +44,13 @@ Partial Public Class MainWindow
 		' *** For Point B ****
 		
 		'Retrieve Lat Lon B from Popped Form
-		atlB = CStr(MathFunctions.lat2)
-		lonB = CStr(MathFunctions.lon2)
+		atlB = MathFunctions.lat2.ToString(CultureInfo.InvariantCulture)
+		lonB = MathFunctions.lon2.ToString(CultureInfo.InvariantCulture)
 		
 		' Start to build URL Point B
 		StrURL = "http://maps.googleapis.com/maps/api/staticmap?center=" + atlB + "," + lonB + "&size=640x640"
 		
-		StrURL = StrURL + " &" _
+		StrURL = StrURL + "&" _
 				+ "markers=color:blue%7Clabel:B%7C" + atlB + "," + lonB
 		StrURL = StrURL + "&Zoom=17"
 		

@@ -37,8 +37,8 @@ Partial Public Class MainWindow
         Dim lon As Integer
         Dim latMin, lonMin As Integer
         Dim SelectedRow As Integer
-        ' flagA gathers every check below, so each empty box shows its own message, and nothing is
-        ' added or saved unless all checks pass.
+        ' flagA gathers every check below, so each empty or non-numeric box shows its own message,
+        ' and nothing is added or saved unless all checks pass.
         flagA = True
 
         If Sitename1.Text <> "" Then
@@ -48,43 +48,43 @@ Partial Public Class MainWindow
             flagA = False
         End If
 
-        If Lat1deg.Text <> "" Then
+        If IsNumeric(Lat1deg.Text) Then
             lat = Lat1deg.Text
         Else
             MessageBox.Show("Site A latitude Deg box needs a value")
             flagA = False
         End If
-        If Lat1Min.Text <> "" Then
+        If IsNumeric(Lat1Min.Text) Then
             latMin = Lat1Min.Text
         Else
             MessageBox.Show("Site A latitude Min box needs a value")
             flagA = False
         End If
-        If lat1sec.Text <> "" Then
+        If IsNumeric(lat1sec.Text) Then
             latSec = lat1sec.Text
         Else
             MessageBox.Show("Site A latitude Sec box needs a value")
             flagA = False
         End If
-        If lon1deg.Text <> "" Then
+        If IsNumeric(lon1deg.Text) Then
             lon = lon1deg.Text
         Else
             MessageBox.Show("Site A longitude Deg box needs a value")
             flagA = False
         End If
-        If lon1min.Text <> "" Then
+        If IsNumeric(lon1min.Text) Then
             lonMin = lon1min.Text
         Else
             MessageBox.Show("Site A longitude Min box needs a value")
             flagA = False
         End If
-        If lon1sec.Text <> "" Then
+        If IsNumeric(lon1sec.Text) Then
             lonSec = lon1sec.Text
         Else
             MessageBox.Show("Site A longitude Sec box needs a value")
             flagA = False
         End If
-        If site1TH.Text <> "" Then
+        If IsNumeric(site1TH.Text) Then
             TH21 = site1TH.Text
         Else
             MessageBox.Show("Site A Tower Height box needs a value")
@@ -138,13 +138,14 @@ Partial Public Class MainWindow
 
         Dim url As String
         url = "http://maps.googleapis.com/maps/api/elevation/xml?locations="
-        url = url & dlat & "," & dlon
+        url = url & dlat.ToString(CultureInfo.InvariantCulture) & "," & dlon.ToString(CultureInfo.InvariantCulture)
         Dim request As WebRequest = WebRequest.Create(url)
         ' This call is not inside a Try, so a failed lookup ends the method before the grid or the
         ' file is touched.
         Dim response As WebResponse = request.GetResponse()
         Dim sr As StreamReader = New StreamReader(response.GetResponseStream())
         responseData = sr.ReadToEnd()
+        sr.Close()
         responseData = responseData.Replace("</ElevationResponse>", "")
         Dim responsesplit() As Object
         ' Splitting on ">" leaves the elevation number at the start of the piece that holds
@@ -158,7 +159,7 @@ Partial Public Class MainWindow
             If alt.Contains("</elevation") Then
                 ' Only the first 8 characters are taken. For example, "123.4567</elevation" gives
                 ' 123.4567.
-                site1ELEV = Strings.Left(responsesplit(x), 8)
+                site1ELEV = Double.Parse(Strings.Left(responsesplit(x), 8), CultureInfo.InvariantCulture)
             End If
         Next
         ' If the response has no elevation element, site1ELEV stays 0.
@@ -167,8 +168,8 @@ Partial Public Class MainWindow
         ' Everything below this point runs only when all the input checks passed.
         If flagA = True Then
 
-            ' The next ID is the saved counter plus one. The counter is stored only when a site is
-            ' added, so an update gives the row that ID without advancing the counter.
+            ' The next ID is the saved counter plus one. The counter is stored on an add and on an
+            ' update alike, so the row written here and the next site added never share an ID.
             ID_counter = My.Settings.SiteIDcounter + 1
             ' SELIndex 0 always means add. Any other value is the index of the grid row to
             ' overwrite.
@@ -179,6 +180,7 @@ Partial Public Class MainWindow
                 ' file is written in.
                 DataGridView3.Rows.Add(ID_counter, profileSiteName, lat, latMin, latSec, SiteHemisGAMSL1, lon, lonMin, lonSec, SiteHemisGE1, dlat, dlon, TH21, site1ELEV, azi)
             Else
+                My.Settings.SiteIDcounter = ID_counter
                 SelectedRow = SELIndex
                 ' A failure while updating only shows its message. The file is still rewritten
                 ' from the grid afterwards.
@@ -213,13 +215,14 @@ Partial Public Class MainWindow
             Dim SiteFileVersion As String
             ' The backup name comes from the site file name. For example, sites.csv gives
             ' sites_Backup.csv.
-            SiteFileVersion = MathFunctions.SiteFileName.Replace(".csv", "_Backup.csv")
+            SiteFileVersion = Path.ChangeExtension(MathFunctions.SiteFileName, Nothing) & "_Backup" & Path.GetExtension(MathFunctions.SiteFileName)
             ' The backup is made before the site file is deleted, so the old contents survive if
             ' writing fails.
+            Dim writeSites As IO.StreamWriter = Nothing
             Try
                 ' An existing backup is deleted first because File.Copy without overwrite throws
-                ' when the target already exists.
-                If (File.Exists(SiteFileVersion)) Then
+                ' when the target already exists. It is kept when there is no site file to copy.
+                If File.Exists(SiteFileVersion) AndAlso File.Exists(MathFunctions.SiteFileName) Then
                     File.Delete(SiteFileVersion)
                     File.Copy(MathFunctions.SiteFileName, SiteFileVersion)
                 Else
@@ -229,7 +232,7 @@ Partial Public Class MainWindow
 
                 If (File.Exists(MathFunctions.SiteFileName)) Then
                     File.Delete(MathFunctions.SiteFileName)
-                    Dim writeSites As New IO.StreamWriter(MathFunctions.SiteFileName)
+                    writeSites = New IO.StreamWriter(MathFunctions.SiteFileName)
 
                     ' The header line takes the grid's column header texts in column order, so the
                     ' file's columns line up with the row values written below.
@@ -278,15 +281,16 @@ Partial Public Class MainWindow
                         site1ELEV = DataGridView3.Item(13, l).Value
                         azi = DataGridView3.Item(14, l).Value
 
-                        ' Each row uses the same 15-field order as the header line.
-                        Dim columntitles As String = ID_counter & "," & profileSiteName & "," & lat & "," & latMin & "," & latSec & "," & _
+                        ' Each row uses the same 15-field order as the header line. The name and the
+                        ' decimal numbers go through CsvField, so a comma in them stays in its field.
+                        Dim columntitles As String = ID_counter & "," & CsvField(profileSiteName) & "," & lat & "," & latMin & "," & CsvField(latSec) & "," & _
                         SiteHemisGAMSL1 & "," & _
                         lon & "," & lonMin & "," & _
-                        lonSec & "," & _
+                        CsvField(lonSec) & "," & _
                         SiteHemisGE1 & "," & _
-                        dlat & "," & dlon & "," & _
-                        TH21 & "," & _
-                        site1ELEV & "," & azi
+                        CsvField(dlat) & "," & CsvField(dlon) & "," & _
+                        CsvField(TH21) & "," & _
+                        CsvField(site1ELEV) & "," & CsvField(azi)
 
                         writeSites.WriteLine(columntitles)
 
@@ -299,6 +303,8 @@ Partial Public Class MainWindow
                 MessageBox.Show(Message)
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                If writeSites IsNot Nothing Then writeSites.Close()
             End Try
 
             ' Both site pickers are rebuilt from the grid, so they list the same names, including

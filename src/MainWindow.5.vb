@@ -34,7 +34,7 @@ Partial Public Class MainWindow
         End If
 
         'getting the site2 degree entered value
-        If lat2deg.Text <> "" Then
+        If IsNumeric(lat2deg.Text) Then
             site2deg = lat2deg.Text
         Else
             MessageBox.Show("Site B latitude Deg box needs a value")
@@ -42,7 +42,7 @@ Partial Public Class MainWindow
         End If
 
         'getting the site2 min 
-        If lat2min.Text <> "" Then
+        If IsNumeric(lat2min.Text) Then
             site2min = lat2min.Text
         Else
             MessageBox.Show("Site B latitude Min box needs a value")
@@ -50,14 +50,14 @@ Partial Public Class MainWindow
         End If
 
         'getting the site2 sec
-        If lat2sec.Text <> "" Then
+        If IsNumeric(lat2sec.Text) Then
             site2sec = lat2sec.Text
         Else
             MessageBox.Show("Site B latitude Sec box needs a value")
             neg = False
         End If
 
-        If lon2deg.Text <> "" Then
+        If IsNumeric(lon2deg.Text) Then
             site2lon = lon2deg.Text
         Else
             MessageBox.Show("Site B longitude Deg box needs a value")
@@ -65,7 +65,7 @@ Partial Public Class MainWindow
         End If
 
         'getting the site2 min 
-        If lon2min.Text <> "" Then
+        If IsNumeric(lon2min.Text) Then
             site2lonmin = lon2min.Text
         Else
             MessageBox.Show("Site B longitude Min box needs a value")
@@ -73,13 +73,13 @@ Partial Public Class MainWindow
         End If
 
         'getting the site2 sec
-        If lon2sec.Text <> "" Then
+        If IsNumeric(lon2sec.Text) Then
             site2lonsec = lon2sec.Text
         Else
             MessageBox.Show("Site B longitude Sec box needs a value")
             neg = False
         End If
-        If site2TH.Text <> "" Then
+        If IsNumeric(site2TH.Text) Then
             site2Height = site2TH.Text
         Else
             MessageBox.Show("Site B Tower Height box needs a value")
@@ -142,7 +142,7 @@ Partial Public Class MainWindow
 
         'grabbing the GE for site 2
         url = "http://maps.googleapis.com/maps/api/elevation/xml?locations="
-        url = url & lat2 & "," & lon2
+        url = url & lat2.ToString(CultureInfo.InvariantCulture) & "," & lon2.ToString(CultureInfo.InvariantCulture)
         Dim request As WebRequest = System.Net.WebRequest.Create(url)
         ' The request is synchronous and blocks the form until the service replies. A failure
         ' throws out of this method before anything is saved.
@@ -150,6 +150,7 @@ Partial Public Class MainWindow
         file = New IO.StreamReader(response.GetResponseStream())
         Dim googleinfo As String
         googleinfo = file.ReadToEnd()
+        file.Close()
         ' The closing root tag is removed so that splitting on ">" leaves each value at the start
         ' of a piece, followed by its own closing tag.
         googleinfo = googleinfo.Replace("</ElevationResponse>", "")
@@ -163,19 +164,19 @@ Partial Public Class MainWindow
                 ' elevation value, of which only the first 8 characters are kept. For example,
                 ' "1608.637817</elevation" gives 1608.637. If several pieces match, the last one
                 ' wins; if none does, the elevation stays 0.
-                site2Elev = Strings.Left(sitesarray(index), 8)
+                site2Elev = Double.Parse(Strings.Left(sitesarray(index), 8), CultureInfo.InvariantCulture)
             End If
         Next
         ' Only the displayed value is rounded to 2 places. The grid and CSV receive the unrounded
         ' 8-character value.
         site2ge.Text = Math.Round(site2Elev, 2)
 
-        Dim streamWriter As System.IO.StreamWriter
+        Dim streamWriter As System.IO.StreamWriter = Nothing
         ''if the positive flag is still raised,
         If neg Then
 
-            ' The new ID is the counter plus one. Only the add branch stores it back into
-            ' SiteIDcounter.
+            ' The new ID is the counter plus one. Both the add and the overwrite store it back into
+            ' SiteIDcounter, so no two rows get the same ID.
             Site2ID = My.Settings.SiteIDcounter + 1
             ' An index of 0 means add a new row, and any other value overwrites that row. Row 0
             ' can therefore never be overwritten through this method.
@@ -193,6 +194,7 @@ Partial Public Class MainWindow
                 End With
             Else
                 'Otherwise, the site exists. SO overwrite.
+                My.Settings.SiteIDcounter = Site2ID
                 Dim ndx As Integer = SELIndex
                 ' An unknown column name or an out-of-range index is reported here, and the file
                 ' is still rewritten afterwards.
@@ -246,13 +248,13 @@ Partial Public Class MainWindow
             Dim backupfile As String
             ''every time we write to the SiteLoc CSV, we 
             ''make a backup copy.
-            backupfile = SiteFileName.Replace(".csv", "_Backup.csv")
+            backupfile = IO.Path.ChangeExtension(SiteFileName, Nothing) & "_Backup" & IO.Path.GetExtension(SiteFileName)
 
             Try
                 ' File.Copy without its overwrite argument throws if the target exists, which is
-                ' why the old backup is deleted first. If SiteFileName itself is missing, the copy
-                ' throws, the Catch below reports it, and no CSV is written.
-                If System.IO.File.Exists(backupfile) = True Then
+                ' why the old backup is deleted first. If SiteFileName itself is missing, the old
+                ' backup is kept, the copy throws, the Catch below reports it, and no CSV is written.
+                If System.IO.File.Exists(backupfile) = True AndAlso System.IO.File.Exists(SiteFileName) Then
                     ' We found an existing copy... delete and then update the backup copy
                     System.IO.File.Delete(backupfile)
                     System.IO.File.Copy(SiteFileName, backupfile)
@@ -327,10 +329,10 @@ Partial Public Class MainWindow
                         site2Elev = DataGridView3.Item(13, k2).Value
                         site2_comingfrom = DataGridView3.Item(14, k2).Value
 
-                        Dim Site2Data As String = Site2ID & "," & site2 & "," & site2deg & "," & site2min & "," & site2sec & "," &
-                        site2ns & "," & site2lon & "," & site2lonmin & "," & site2lonsec & "," &
-                        site2ew & "," & lat2 & "," & lon2 & "," & site2Height & "," &
-                        site2Elev & "," & site2_comingfrom
+                        Dim Site2Data As String = Site2ID & "," & CsvField(site2) & "," & site2deg & "," & site2min & "," & CsvField(site2sec) & "," &
+                        site2ns & "," & site2lon & "," & site2lonmin & "," & CsvField(site2lonsec) & "," &
+                        site2ew & "," & CsvField(lat2) & "," & CsvField(lon2) & "," & CsvField(site2Height) & "," &
+                        CsvField(site2Elev) & "," & CsvField(site2_comingfrom)
                         streamWriter.WriteLine(Site2Data)
                     Next
                     streamWriter.Close()
@@ -340,6 +342,8 @@ Partial Public Class MainWindow
             Catch ex As Exception
 
                 MessageBox.Show(ex.Message)
+            Finally
+                If streamWriter IsNot Nothing Then streamWriter.Close()
             End Try
 
 
@@ -466,8 +470,9 @@ Partial Public Class MainWindow
         Dim ewstring As String
         Dim index As Integer
         ' SelectedIndex is used directly as the grid row index. This relies on the list order
-        ' built in RebuildSitePickers.
+        ' built in RebuildSitePickers. With no selection (-1) the boxes are left as they are.
         index = Sitename1.SelectedIndex
+        If index = -1 Then Exit Sub
 
 
         'these bad boys will be outputed through a lookup of the datatable.

@@ -16,6 +16,7 @@ Partial Public Class MainWindow
 
 
         Rowsel = sitename2.SelectedIndex
+        If Rowsel = -1 Then Exit Sub
 
         lat2deg.Text = DataGridView3.Item("LatDeg", Rowsel).Value
         lat2min.Text = DataGridView3.Item("LatMin", Rowsel).Value
@@ -154,8 +155,8 @@ Partial Public Class MainWindow
 
             ' Cells 10 and 11 hold the decimal latitude and longitude, the same columns the site
             ' file writes as its decimal fields.
-            Lat = DataGridView3.Rows(e.RowIndex).Cells(10).Value.ToString
-            Lon = DataGridView3.Rows(e.RowIndex).Cells(11).Value.ToString
+            Lat = CDbl(DataGridView3.Rows(e.RowIndex).Cells(10).Value).ToString(CultureInfo.InvariantCulture)
+            Lon = CDbl(DataGridView3.Rows(e.RowIndex).Cells(11).Value).ToString(CultureInfo.InvariantCulture)
 
 
             ' The map is centred on the site at 640x640, with a marker on the same point and a
@@ -163,7 +164,7 @@ Partial Public Class MainWindow
             googleMapsAPIStr = "http://maps.googleapis.com/maps/api/staticmap?center=" & Lat & "," & Lon & "&size=640x640"
 
 
-            googleMapsAPIStr = googleMapsAPIStr & " &markers=color:blue%7Clabel:*%7C" & Lat & "," & Lon
+            googleMapsAPIStr = googleMapsAPIStr & "&markers=color:blue%7Clabel:*%7C" & Lat & "," & Lon
 
 
             googleMapsAPIStr = googleMapsAPIStr & "&Zoom=17"
@@ -187,8 +188,12 @@ Partial Public Class MainWindow
             End If
 
             ' The download runs on the UI thread, so the form does not respond until the image
-            ' arrives.
-            PictureBox4.Image = New System.Drawing.Bitmap(New MemoryStream(New WebClient().DownloadData(strmaptype)))
+            ' arrives. A failed download shows its message and leaves the last map.
+            Try
+                PictureBox4.Image = New System.Drawing.Bitmap(New MemoryStream(New WebClient().DownloadData(strmaptype)))
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+            End Try
         End If
     End Sub
 
@@ -196,7 +201,7 @@ Partial Public Class MainWindow
         Dim RowSel As Integer
 
 
-        If DataGridView3.CurrentRow.Index >= 0 AndAlso Not DataGridView3.CurrentRow.IsNewRow Then
+        If DataGridView3.CurrentRow IsNot Nothing AndAlso DataGridView3.CurrentRow.Index >= 0 AndAlso Not DataGridView3.CurrentRow.IsNewRow Then
 
             RowSel = DataGridView3.CurrentRow.Index
             Dim result As DialogResult
@@ -210,15 +215,15 @@ Partial Public Class MainWindow
                 DataGridView3.Rows.Remove(DataGridView3.Rows(RowSel))
 
                 Dim csvfilenamebackup As String
-                Dim SitesFile As System.IO.StreamWriter
+                Dim SitesFile As System.IO.StreamWriter = Nothing
 
                 ' The backup keeps the file as it was before this delete; for example, sites.csv
                 ' is copied to sites_Backup.csv.
-                csvfilenamebackup = SiteFileName.Replace(".csv", "_Backup.csv")
+                csvfilenamebackup = Path.ChangeExtension(SiteFileName, Nothing) & "_Backup" & Path.GetExtension(SiteFileName)
                 Try
                     ' File.Copy without the overwrite flag throws if the target exists, so any old
-                    ' backup is deleted first.
-                    If System.IO.File.Exists(csvfilenamebackup) Then
+                    ' backup is deleted first, unless there is no site file to copy over it.
+                    If System.IO.File.Exists(csvfilenamebackup) AndAlso System.IO.File.Exists(SiteFileName) Then
                         System.IO.File.Delete(csvfilenamebackup)
                         System.IO.File.Copy(SiteFileName, csvfilenamebackup)
                     Else
@@ -309,7 +314,7 @@ Partial Public Class MainWindow
                             tmpge = DataGridView3.Item(13, J).Value
                             tmpamsl = DataGridView3.Item(14, J).Value
 
-                            Output1 = tmpsiteid & "," & tmpsitename & "," & tmpdeg & "," & tmpmin & "," & tmpsec & "," & tmpNS & "," & tmplondeg & "," & tmplonmin & "," & tmplonsec & "," & tmpEW & "," & tmpdec_lat & "," & tmpdec_lon & "," & tmpth & "," & tmpge & "," & tmpamsl
+                            Output1 = tmpsiteid & "," & CsvField(tmpsitename) & "," & tmpdeg & "," & tmpmin & "," & CsvField(tmpsec) & "," & tmpNS & "," & tmplondeg & "," & tmplonmin & "," & CsvField(tmplonsec) & "," & tmpEW & "," & CsvField(tmpdec_lat) & "," & CsvField(tmpdec_lon) & "," & CsvField(tmpth) & "," & CsvField(tmpge) & "," & CsvField(tmpamsl)
                             SitesFile.WriteLine(Output1)
 
                         Next
@@ -321,6 +326,8 @@ Partial Public Class MainWindow
                 Catch ex As Exception
 
                     MessageBox.Show(ex.Message)
+                Finally
+                    If SitesFile IsNot Nothing Then SitesFile.Close()
                 End Try
                 RebuildSitePickers()
             End If
@@ -429,7 +436,7 @@ Partial Public Class MainWindow
     Private Sub Delete_Click(sender As Object, e As EventArgs) Handles Delete.Click
         Dim RowSel As Integer
 
-        If DataGridView4.CurrentRow.Index >= 0 AndAlso Not DataGridView4.CurrentRow.IsNewRow Then
+        If DataGridView4.CurrentRow IsNot Nothing AndAlso DataGridView4.CurrentRow.Index >= 0 AndAlso Not DataGridView4.CurrentRow.IsNewRow Then
 
             RowSel = DataGridView4.CurrentRow.Index
             Dim result As DialogResult

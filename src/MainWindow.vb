@@ -96,8 +96,9 @@ Partial Public Class MainWindow
         ReDim GoogleData.path(1500)
 
         If File.Exists(SiteFileName) Then 'This code is to import the site database
+            Dim sr1 As StreamReader = Nothing
             Try
-                Dim sr1 As StreamReader = New StreamReader(SiteFileName)
+                sr1 = New StreamReader(SiteFileName)
                 ' The first line is treated as a header and skipped. Its split values are never
                 ' used. An empty file makes ReadLine return Nothing, so Split throws and the Catch
                 ' reports it.
@@ -105,25 +106,27 @@ Partial Public Class MainWindow
                 Dim values() As String = inTest3.Split(New Char() {","c})
                 Do While Not sr1.EndOfStream
                     Dim inTest33 As String = sr1.ReadLine
-                    Dim sValues() As String = inTest33.Split(New Char() {","c})
+                    Dim sValues() As String = CsvFields(inTest33)
                     ' Each site row must split into at least 15 fields. A shorter row throws, the
                     ' Catch below reports it, and the rows after it are not loaded, while rows
-                    ' already added stay in the grid. The split is on every comma, so a quoted
-                    ' value containing a comma shifts the later columns.
+                    ' already added stay in the grid. A quoted value is one field, commas and all.
                     DataGridView3.Rows.Add(sValues(0), sValues(1), sValues(2), sValues(3), sValues(4), sValues(5), sValues(6), sValues(7), sValues(8), sValues(9), sValues(10), sValues(11), sValues(12), sValues(13), sValues(14))
                 Loop
 
                 sr1.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                If sr1 IsNot Nothing Then sr1.Close()
             End Try
         Else
             MsgBox("Site Database Not found")
         End If
 
         If File.Exists(PathDatabaseName) Then 'This code is to import the Path database
+            Dim sr As StreamReader = Nothing
             Try
-                Dim sr As StreamReader = New StreamReader(PathDatabaseName)
+                sr = New StreamReader(PathDatabaseName)
                 ' The first line of the path file is likewise skipped as a header.
                 Dim inTest As String = sr.ReadLine
                 Dim values() As String = inTest.Split(New Char() {","c})
@@ -131,7 +134,7 @@ Partial Public Class MainWindow
 
                 While Not sr.EndOfStream
                     inTest = sr.ReadLine
-                    values = inTest.Split(New Char() {","c})
+                    values = CsvFields(inTest)
                     ' Only an exact "T" sets a flag. "t", "True", "1" or a padded " T" all read as
                     ' False.
                     If values(0) = "T" Then
@@ -171,6 +174,8 @@ Partial Public Class MainWindow
                 sr.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                If sr IsNot Nothing Then sr.Close()
             End Try
         Else
             MsgBox("Path Database Not found")

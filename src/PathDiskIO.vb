@@ -10,14 +10,16 @@ Module PathDiskIO
     ''' </summary>
     Public Sub writePathFile(ByVal message As String)
         Dim strSaveString As String = ""
-        ' Example: C:\Links\plan.csv gives C:\Links\plan_Backup.csv. The match is case-sensitive
-        ' and replaces every ".csv" in the path.
-        strSaveString = PathDatabaseName.Replace(".csv", "_Backup.csv")
+        ' Example: C:\Links\plan.csv gives C:\Links\plan_Backup.csv, and PLAN.CSV gives
+        ' PLAN_Backup.CSV, so the backup never takes the table's own name.
+        strSaveString = Path.ChangeExtension(PathDatabaseName, Nothing) & "_Backup" & Path.GetExtension(PathDatabaseName)
+        Dim writer As StreamWriter = Nothing
         Try
 
             ' File.Copy without an overwrite flag throws when the target exists, so the old backup
-            ' has to be deleted before the new copy is made.
-            If File.Exists(strSaveString) Then
+            ' has to be deleted before the new copy is made. A backup is replaced only when there
+            ' is a table to copy over it.
+            If File.Exists(strSaveString) AndAlso File.Exists(PathDatabaseName) Then
                 File.Delete(strSaveString)
                 File.Copy(PathDatabaseName, strSaveString)
             ElseIf File.Exists(PathDatabaseName) Then
@@ -29,7 +31,7 @@ Module PathDiskIO
                 File.Delete(PathDatabaseName)
             End If
 
-            Dim writer As New StreamWriter(PathDatabaseName)
+            writer = New StreamWriter(PathDatabaseName)
 
             ' The header line comes from the header texts of columns 1 to 33; column 0 is never
             ' written. The row loop reads the same indexes, so both lists must follow the grid's
@@ -68,8 +70,8 @@ Module PathDiskIO
             Dim EBMask As String = MainWindow.DataGridView4.Columns(32).HeaderText
             Dim Comment As String = MainWindow.DataGridView4.Columns(33).HeaderText
 
-            ' Fields are joined with commas and never quoted, so any text that contains a comma
-            ' adds an extra field to that line.
+            ' Fields are joined with commas. A cell whose text holds a comma or a quote is written
+            ' quoted by CsvField, so it stays one field when the file is read back.
             writer.Write(SiteName)
             writer.Write(",")
             writer.Write(Band)
@@ -141,26 +143,26 @@ Module PathDiskIO
             For i As Integer = 0 To (MainWindow.DataGridView4.RowCount - 2)
                 ' The first field of every data row is always "F", whatever column 1 holds.
                 SiteName = "F"
-                ' Cell values are converted to String implicitly. A cell whose value is Nothing
+                ' Cell values are converted to String by CsvField. A cell whose value is Nothing
                 ' becomes an empty field.
-                Band = MainWindow.DataGridView4.Item(2, i).Value
-                AB1ID = MainWindow.DataGridView4.Item(3, i).Value
-                AAzimuth = MainWindow.DataGridView4.Item(4, i).Value
-                AHAGL = MainWindow.DataGridView4.Item(5, i).Value
-                AER = MainWindow.DataGridView4.Item(6, i).Value
-                BB1ID = MainWindow.DataGridView4.Item(7, i).Value
-                BAzimuth = MainWindow.DataGridView4.Item(8, i).Value
-                BHAGL = MainWindow.DataGridView4.Item(9, i).Value
-                BER = MainWindow.DataGridView4.Item(10, i).Value
-                ArbAng = MainWindow.DataGridView4.Item(11, i).Value
-                BrbAng = MainWindow.DataGridView4.Item(12, i).Value
-                Mfg = MainWindow.DataGridView4.Item(13, i).Value
-                Model = MainWindow.DataGridView4.Item(14, i).Value
-                Capacity = MainWindow.DataGridView4.Item(15, i).Value
-                AARC = MainWindow.DataGridView4.Item(16, i).Value
-                BARC = MainWindow.DataGridView4.Item(17, i).Value
-                ATxFreq = MainWindow.DataGridView4.Item(18, i).Value
-                BTxFreq = MainWindow.DataGridView4.Item(19, i).Value
+                Band = CsvField(MainWindow.DataGridView4.Item(2, i).Value)
+                AB1ID = CsvField(MainWindow.DataGridView4.Item(3, i).Value)
+                AAzimuth = CsvField(MainWindow.DataGridView4.Item(4, i).Value)
+                AHAGL = CsvField(MainWindow.DataGridView4.Item(5, i).Value)
+                AER = CsvField(MainWindow.DataGridView4.Item(6, i).Value)
+                BB1ID = CsvField(MainWindow.DataGridView4.Item(7, i).Value)
+                BAzimuth = CsvField(MainWindow.DataGridView4.Item(8, i).Value)
+                BHAGL = CsvField(MainWindow.DataGridView4.Item(9, i).Value)
+                BER = CsvField(MainWindow.DataGridView4.Item(10, i).Value)
+                ArbAng = CsvField(MainWindow.DataGridView4.Item(11, i).Value)
+                BrbAng = CsvField(MainWindow.DataGridView4.Item(12, i).Value)
+                Mfg = CsvField(MainWindow.DataGridView4.Item(13, i).Value)
+                Model = CsvField(MainWindow.DataGridView4.Item(14, i).Value)
+                Capacity = CsvField(MainWindow.DataGridView4.Item(15, i).Value)
+                AARC = CsvField(MainWindow.DataGridView4.Item(16, i).Value)
+                BARC = CsvField(MainWindow.DataGridView4.Item(17, i).Value)
+                ATxFreq = CsvField(MainWindow.DataGridView4.Item(18, i).Value)
+                BTxFreq = CsvField(MainWindow.DataGridView4.Item(19, i).Value)
                 ' These three columns are looked up by name, not by index, so the grid must keep
                 ' columns named PolH, PolV and ATPC. An empty cell compares as False and is
                 ' written as "F".
@@ -179,17 +181,17 @@ Module PathDiskIO
                 Else
                     ATPC = "F"
                 End If
-                ModType = MainWindow.DataGridView4.Item(23, i).Value
-                Portgrp = MainWindow.DataGridView4.Item(24, i).Value
-                Device = MainWindow.DataGridView4.Item(25, i).Value
-                AntID = MainWindow.DataGridView4.Item(26, i).Value
-                TXPow = MainWindow.DataGridView4.Item(27, i).Value
-                BAATPC = MainWindow.DataGridView4.Item(28, i).Value
-                ABWDTH = MainWindow.DataGridView4.Item(29, i).Value
-                TargetRSL = MainWindow.DataGridView4.Item(30, i).Value
-                TXMask = MainWindow.DataGridView4.Item(31, i).Value
-                EBMask = MainWindow.DataGridView4.Item(32, i).Value
-                Comment = MainWindow.DataGridView4.Item(33, i).Value
+                ModType = CsvField(MainWindow.DataGridView4.Item(23, i).Value)
+                Portgrp = CsvField(MainWindow.DataGridView4.Item(24, i).Value)
+                Device = CsvField(MainWindow.DataGridView4.Item(25, i).Value)
+                AntID = CsvField(MainWindow.DataGridView4.Item(26, i).Value)
+                TXPow = CsvField(MainWindow.DataGridView4.Item(27, i).Value)
+                BAATPC = CsvField(MainWindow.DataGridView4.Item(28, i).Value)
+                ABWDTH = CsvField(MainWindow.DataGridView4.Item(29, i).Value)
+                TargetRSL = CsvField(MainWindow.DataGridView4.Item(30, i).Value)
+                TXMask = CsvField(MainWindow.DataGridView4.Item(31, i).Value)
+                EBMask = CsvField(MainWindow.DataGridView4.Item(32, i).Value)
+                Comment = CsvField(MainWindow.DataGridView4.Item(33, i).Value)
                 writer.Write(SiteName)
                 writer.Write(",")
                 writer.Write(Band)
@@ -265,7 +267,30 @@ Module PathDiskIO
             ' Every failure is reported only as a message box and is not rethrown. If it happens
             ' after the old table was deleted, the backup file holds the previous contents.
             MessageBox.Show(e.Message)
+        Finally
+            ' A failure part-way still closes the file, with the lines written so far.
+            If writer IsNot Nothing Then writer.Close()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A value as one field of a CSV line: text that holds a comma (a name, a comment, or a number
+    ''' in a culture that writes a decimal comma) or a quote is put in quotes, its quotes doubled.
+    ''' </summary>
+    Public Function CsvField(value As Object) As String
+        Dim text As String = CStr(value) & ""
+        If text.Contains(",") Or text.Contains("""") Then text = """" & text.Replace("""", """""") & """"
+        Return text
+    End Function
+
+    ''' <summary>The fields of one CSV line as CsvField writes them: a quoted field is one value.</summary>
+    Public Function CsvFields(line As String) As String()
+        Using parser As New FileIO.TextFieldParser(New StringReader(line))
+            parser.SetDelimiters(",")
+            parser.HasFieldsEnclosedInQuotes = True
+            parser.TrimWhiteSpace = False
+            Return parser.ReadFields()
+        End Using
+    End Function
 
 End Module

@@ -20,7 +20,8 @@ Module PathErrorchecking
 
             ' Indexes 1 to NumberOfDatapoints - 2 skip both end points. With 10 points, indexes 1
             ' to 8 are checked. With fewer than 3 points no rows are added. Cells fill by
-            ' position, so this order must match the grid's columns.
+            ' position, so this order must match the grid's columns. A run of failing points is
+            ' listed once, at its first point: PathViolation clears only at a point that passes.
             MainWindow.DataGridView2.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), googledata.GE_Error(RXGE), googledata.FresnelZone(RXGE), googledata.Groundswell(RXGE), googledata.path(RXGE))
 
             If googledata.GE(RXGE) > googledata.path(RXGE) And Not PathViolation Then
@@ -31,7 +32,7 @@ Module PathErrorchecking
 
                 MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "Path Blocked")
                 linenumber = linenumber + 1
-            Else
+            ElseIf googledata.GE(RXGE) <= googledata.path(RXGE) Then
                 PathViolation = False
             End If
 
@@ -47,7 +48,7 @@ Module PathErrorchecking
                     PathViolation = True
                     MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "*Path Terrian Error Violation ")
                     linenumber = linenumber + 1
-                Else
+                ElseIf (googledata.GE(RXGE) + googledata.GE_Error(RXGE)) <= googledata.path(RXGE) Then
                     PathViolation = False
                 End If
 
@@ -65,7 +66,7 @@ Module PathErrorchecking
                     PathViolation = True
                     MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "*Fresnel Zone 60%")
                     linenumber = linenumber + 1
-                Else
+                ElseIf googledata.GE(RXGE) <= googledata.FresnelZone60(RXGE) Then
                     PathViolation = False
                 End If
 
@@ -79,7 +80,7 @@ Module PathErrorchecking
                     PathViolation = True
                     MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "*Fresnel Zone 60% GE Error")
                     linenumber = linenumber + 1
-                Else
+                ElseIf (googledata.GE(RXGE) + googledata.GE_Error(RXGE)) <= googledata.FresnelZone60(RXGE) Then
                     PathViolation = False
                 End If
 

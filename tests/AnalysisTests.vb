@@ -47,8 +47,9 @@ Public Class AnalysisTests
                    Dim shown = {w.pathlength, w.pathloss, w.AZMAtoB, w.AZMBtoA, w.MaxGroundCurve, w.site1ge, w.site2ge, w.site1AMSL, w.site2AMSL,
                                 w.site1dt, w.site2dt, w.unfadedRXLevel, w.RXThreshold, w.LinkMargin, w.SiteFreq1, w.FresnelZone}.Select(Function(box) box.Text)
                    ' 8084 m at 10 GHz: loss 18.15 + 80 + 32.44 dB; A's ground 100 m, B's 210 m (1 km from the hill's top).
-                   Assert.Equal({"8.08 KM", "130.59", "89.96", "270.04", "0.96", "100", "210", "400", "509",
-                                 "0.77", "-0.77", "-44.59", "-80", "35.41", "10", "7.79"}, shown)
+                   ' Each AMSL is that site's ground plus its antenna height; the bulge is only shown.
+                   Assert.Equal({"8.08 KM", "130.59", "89.96", "270.04", "0.96", "100", "210", "400", "510",
+                                 "0.78", "-0.78", "-44.59", "-80", "35.41", "10", "7.79"}, shown)
                    Dim n As Integer = MathFunctions.GoogleData.NumberOfDatapoints
                    Assert.Equal(269, n)
                    Assert.Equal(n, w.Chart1.Series(0).Points.Count)
@@ -78,7 +79,7 @@ Public Class AnalysisTests
     Sub HarmlessMistakesStopTheAnalysis()
         Ui.Run(Sub()
                    PrepareAcrossTheHill(300, 300)
-                   Ui.Window.lon1sec.Text = ""
+                   Ui.Window.lon1sec.Text = "0..5"
                    Assert.Equal({"Please check Site A Coordinates "}, RunAnalysis())
                    Assert.Equal("", Ui.Window.pathlength.Text)
 
@@ -107,7 +108,9 @@ Public Class AnalysisTests
                    For Each choice In {(w.RadioButton2, "roadmap"), (w.RadioButton3, "satellite"), (w.RadioButton4, "hybrid"), (w.RadioButton1, "terrain")}
                        Dim asked As Integer = Ui.Urls.Count
                        choice.Item1.Checked = True
-                       Assert.Contains(Ui.Urls.Skip(asked), Function(u) u.Contains("/staticmap?") And u.EndsWith("&maptype=" & choice.Item2))
+                       ' 8.08 km gets one zoom, Zoom=13.
+                       Assert.Contains(Ui.Urls.Skip(asked), Function(u) u.Contains("/staticmap?") And u.EndsWith("&maptype=" & choice.Item2) And
+                                           u.Split({"&Zoom="}, StringSplitOptions.None).Length = 2 And u.Contains("&Zoom=13&"))
                    Next
                    Dim n As Integer = MathFunctions.GoogleData.NumberOfDatapoints
                    For Each box In {(w.CBEarthCurve, w.Chart1, 1), (w.CBTerrainError, w.Chart1, 2), (w.CBFresnelZone, w.Chart1, 3), (w.CBfresnelzone60, w.Chart1, 4),
@@ -172,7 +175,8 @@ Public Class AnalysisTests
     Sub DoWeHaveAPathListsEachKindOfWarning()
         Ui.Run(Sub()
                    Ui.Start()
-                   Dim listed = Function(ground As Integer, groundError As Integer) As List(Of String)
+                   ' The ground and its error are set at the first `run` checked points.
+                   Dim listed = Function(ground As Integer, groundError As Integer, run As Integer) As List(Of String)
                                     Dim points As New GE_Point With {.NumberOfDatapoints = 5}
                                     ReDim points.distance(4), points.lat_array(4), points.lon_array(4), points.GE(4), points.GE_Error(4),
                                           points.FresnelZone(4), points.FresnelZone60(4), points.Groundswell(4), points.path(4)
@@ -181,15 +185,20 @@ Public Class AnalysisTests
                                         points.path(i) = 100
                                         points.FresnelZone60(i) = 90
                                     Next
-                                    points.GE(2) = ground
-                                    points.GE_Error(2) = groundError
+                                    For i As Integer = 1 To run
+                                        points.GE(i) = ground
+                                        points.GE_Error(i) = groundError
+                                    Next
                                     PathErrorchecking.DoWeHaveAPath(points)
                                     Return Warnings()
                                 End Function
-                   Assert.Equal({"Path Blocked"}, listed(110, 15))
-                   Assert.Equal({"*Path Terrian Error Violation ", "*Fresnel Zone 60%", "*Fresnel Zone 60% GE Error"}, listed(95, 15))
-                   Assert.Equal({"*Fresnel Zone 60% GE Error"}, listed(85, 15))
-                   Assert.Empty(listed(85, 5))
+                   Assert.Equal({"Path Blocked"}, listed(110, 15, 1))
+                   Assert.Equal({"*Path Terrian Error Violation ", "*Fresnel Zone 60%", "*Fresnel Zone 60% GE Error"}, listed(95, 15, 1))
+                   Assert.Equal({"*Fresnel Zone 60% GE Error"}, listed(85, 15, 1))
+                   Assert.Empty(listed(85, 5, 1))
+                   ' Three points in a row that fail a check are one warning, at the first of them.
+                   Assert.Equal({"Path Blocked"}, listed(110, 15, 3))
+                   Assert.Equal({"*Path Terrian Error Violation ", "*Fresnel Zone 60%", "*Fresnel Zone 60% GE Error"}, listed(95, 15, 3))
                End Sub)
     End Sub
 

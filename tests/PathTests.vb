@@ -42,6 +42,22 @@ Public Class PathTests
     End Sub
 
     <Fact>
+    Sub ASecondPathKeepsTheFirstInAnUpperCaseFile()
+        Ui.Run(Sub()
+                   SiteTests.AddAlphaAndBravo()
+                   SetEquipment()
+                   MathFunctions.PathDatabaseName = Path.ChangeExtension(MathFunctions.PathDatabaseName, ".CSV")
+                   Ui.Window.Sitename1.Text = "Alpha"
+                   Ui.Window.sitename2.Text = "Bravo"
+                   For Each count As Integer In {1, 2}
+                       Assert.Equal({"Path Added to Database"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(Ui.Window.AddPath)))
+                       Assert.Equal(1 + count, PathFile().Length)
+                   Next
+                   Assert.Equal(2, File.ReadAllLines(Path.ChangeExtension(MathFunctions.PathDatabaseName, Nothing) & "_Backup.CSV").Length)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub AddPathWithoutTheSitesAddsNothing()
         Ui.Run(Sub()
                    Ui.Start()
@@ -83,6 +99,10 @@ Public Class PathTests
     Sub StartLoadsBackTheWrittenPathFile()
         Ui.Run(Sub()
                    AddPath()
+                   ' A model name with a comma stays one field.
+                   Ui.Window.DataGridView4.Item("Model", 0).Value = "M1, rev 2"
+                   Ui.Window.DataGridView4.CurrentCell = Ui.Window.DataGridView4(2, 0)
+                   Ui.Answer(DialogResult.Yes, Sub() Ui.Click(Ui.Window.Update))
                    Dim written = PathRows().Single().Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToList()
                    Ui.Start(Path.GetDirectoryName(MathFunctions.PathDatabaseName))
                    Dim loaded = PathRows().Single().Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value).ToList()
@@ -118,6 +138,12 @@ Public Class PathTests
                    MathFunctions.PathEquiment = taken
                    Assert.Empty(Ui.Answer(DialogResult.OK, Sub() Ui.Click(w.Button1)))
                    Assert.Equal("3.94 KM", w.pathlength.Text)
+                   ' Once Bravo is deleted, OK leaves site B unpicked, with a site picked there before.
+                   w.DataGridView3.CurrentCell = w.DataGridView3(0, 1)
+                   Ui.Answer(DialogResult.Yes, Sub() Ui.Click(w.DeleteSite))
+                   w.sitename2.SelectedIndex = 0
+                   Ui.Click(w.OK)
+                   Assert.Equal({0, -1}, {w.Sitename1.SelectedIndex, w.sitename2.SelectedIndex})
                End Sub)
     End Sub
 

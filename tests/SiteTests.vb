@@ -1,5 +1,9 @@
+Imports System.Globalization
 Imports System.IO
+Imports System.Net
+Imports System.Threading
 Imports Settings = Path_Profile_Tool.My.MySettings
+Imports Stand_in = GoogleMaps.Program
 
 Public Class SiteTests
 
@@ -62,7 +66,7 @@ Public Class SiteTests
                    Ui.Start()
                    Dim asked As Integer = Ui.Urls.Count
                    TypeSiteA("Alpha", 0, "30")
-                   Ui.Window.lon1sec.Text = ""
+                   Ui.Window.lon1sec.Text = "0..5"
                    Assert.Equal({"Site A longitude Sec box needs a value"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(Ui.Window.SiteAaddtodatabase)))
                    TypeSiteB("Charlie", 57, "40")
                    Ui.Window.lat2deg.Text = ""
@@ -88,6 +92,10 @@ Public Class SiteTests
                    Assert.Equal({"Site Updated"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(w.SiteBupdate)))
                    Assert.Equal("Bravo 2", SiteRows()(1).Split(","c)(1))
                    Assert.Equal("Bravo 2", SiteFile()(2).Split(","c)(1))
+                   ' A site added after the updates gets an ID of its own.
+                   TypeSiteA("Charlie", 3, "20")
+                   Ui.Answer(DialogResult.OK, Sub() Ui.Click(w.SiteAaddtodatabase))
+                   Assert.Equal(3, SiteRows().Select(Function(r) r.Split(","c)(0)).Distinct().Count())
                End Sub)
     End Sub
 
@@ -115,6 +123,14 @@ Public Class SiteTests
                    w.Sitename1.SelectedIndex = 1
                    w.sitename2.SelectedIndex = 1
                    Assert.Equal({"75", "1", "75", "1"}, {w.lon1deg.Text, w.lon1min.Text, w.lon2deg.Text, w.lon2min.Text})
+                   ' A degree cell typed as text fails the rewrite: its message shows, and the site file
+                   ' is closed with the rows before it.
+                   w.DataGridView3.Item("LatDeg", 1).Value = "4x"
+                   w.DataGridView3.CurrentCell = w.DataGridView3(0, 0)
+                   Dim said = Ui.Answer(DialogResult.Yes, Sub() Ui.Click(w.DeleteSite))
+                   Assert.Equal(3, said.Count)
+                   Assert.NotEqual("Site Deleted", said(2))
+                   Assert.Equal({Header}, SiteFile())
                End Sub)
     End Sub
 
@@ -130,6 +146,28 @@ Public Class SiteTests
                    w.sitename2.SelectedIndex = 0
                    Assert.Equal({"45", "0", "0", "North (+)", "75", "0", "0", "West (-)", "45", "-75", "30", "400", "0"},
                                 {w.lat2deg, w.lat2min, w.lat2sec, w.Site2NorS, w.lon2deg, w.lon2min, w.lon2sec, w.Site2EorW, w.lat2dec, w.lon2dec, w.site2TH, w.site2ge, w.site2AMSL}.Select(Function(c) c.Text))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub ADecimalCommaCultureAsksForAndKeepsTheSameSite()
+        Ui.Run(Sub()
+                   Ui.Start()
+                   Dim culture As CultureInfo = Thread.CurrentThread.CurrentCulture
+                   Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+                   Try
+                       TypeSiteA("Alpha", 0, "30.5")
+                       Ui.Window.lon1sec.Text = "42"
+                       Assert.Equal({"Site Added to Database"}, Ui.Answer(DialogResult.OK, Sub() Ui.Click(Ui.Window.SiteAaddtodatabase)))
+                       Assert.EndsWith("locations=45,-75.011667", Ui.Urls.Last())
+                       Dim ground As String = Stand_in.Elevation(45, -75.011667).ToString("0.0000000", CultureInfo.InvariantCulture)
+                       Dim added = Ui.Window.DataGridView3.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToList()
+                       Assert.Equal(Double.Parse(Left(ground, 8), CultureInfo.InvariantCulture), CDbl(added(13)))
+                       Ui.Start(Path.GetDirectoryName(MathFunctions.SiteFileName))
+                       Assert.Equal(added, Ui.Window.DataGridView3.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))
+                   Finally
+                       Thread.CurrentThread.CurrentCulture = culture
+                   End Try
                End Sub)
     End Sub
 
@@ -168,6 +206,14 @@ Public Class SiteTests
                    Assert.StartsWith("http://maps.googleapis.com/maps/api/staticmap?center=45,-74.95&", Ui.Urls.Last())
                    Assert.EndsWith("&maptype=roadmap", Ui.Urls.Last())
                    Assert.NotNull(w.PictureBox4.Image)
+                   ' With the map service out of reach, the click shows why and keeps the last map.
+                   Dim shown As Drawing.Image = w.PictureBox4.Image
+                   Dim closed As New Sockets.TcpListener(IPAddress.Loopback, 0)
+                   closed.Start()
+                   WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", CType(closed.LocalEndpoint, IPEndPoint).Port)
+                   closed.Stop()
+                   Assert.Single(Ui.Answer(DialogResult.OK, Sub() Ui.Raise(w.DataGridView3, "OnCellClick", New DataGridViewCellEventArgs(0, 1))))
+                   Assert.Same(shown, w.PictureBox4.Image)
                End Sub)
     End Sub
 

@@ -60,9 +60,7 @@ Module Program
                 contentType = "text/plain"
                 body = Encoding.ASCII.GetBytes("not found")
         End Select
-        ' The body ends where the connection closes. With a Content-Length, Mono keeps a small
-        ' response's connection until the caller closes the response, which the program never does,
-        ' and its third request to the same host waits for a free connection until it times out.
+        ' The body ends where the connection closes.
         Dim head As Byte() = Encoding.ASCII.GetBytes("HTTP/1.1 " & status & vbCrLf & "Content-Type: " & contentType & vbCrLf &
             "Connection: close" & vbCrLf & vbCrLf)
         stream.Write(head, 0, head.Length)
