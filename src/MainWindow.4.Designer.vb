@@ -1,4 +1,0 @@
-Partial Class MainWindow
-    Inherits System.Windows.Forms.Form
-
-End Class
