@@ -409,7 +409,7 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub site1rc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles site1TH.KeyPress
+    Private Sub site1TH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles site1TH.KeyPress
         ' Tower height accepts "." as well, because it is read into a Double.
         If Asc(e.KeyChar) <> 13 AndAlso Asc(e.KeyChar) <> 8 AndAlso Not IsNumeric(e.KeyChar) AndAlso e.KeyChar <> "." Then
             MessageBox.Show("Please enter numbers only")
@@ -453,7 +453,7 @@ Partial Public Class MainWindow
         End If
     End Sub
 
-    Private Sub site2rc_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles site2TH.KeyPress
+    Private Sub site2TH_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles site2TH.KeyPress
         If Asc(e.KeyChar) <> 13 AndAlso Asc(e.KeyChar) <> 8 AndAlso Not IsNumeric(e.KeyChar) AndAlso e.KeyChar <> "." Then
             MessageBox.Show("Please enter numbers only")
             e.Handled = True

@@ -76,21 +76,21 @@ Partial Public Class MainWindow
         lon2dec.Text = lon2
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CBTerrainError.CheckedChanged
+    Private Sub CBTerrainError_CheckedChanged(sender As Object, e As EventArgs) Handles CBTerrainError.CheckedChanged
         ' Redraws only once a path has been computed. Until then PathDistanceM is not above zero
         ' and there is nothing to chart.
         If GoogleData.PathDistanceM > 0 Then Create_Chart(GoogleData)
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CBEarthCurve.CheckedChanged
+    Private Sub CBEarthCurve_CheckedChanged(sender As Object, e As EventArgs) Handles CBEarthCurve.CheckedChanged
         If GoogleData.PathDistanceM > 0 Then Create_Chart(GoogleData)
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles CBFresnelZone.CheckedChanged
+    Private Sub CBFresnelZone_CheckedChanged(sender As Object, e As EventArgs) Handles CBFresnelZone.CheckedChanged
         If GoogleData.PathDistanceM > 0 Then Create_Chart(GoogleData)
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(sender As Object, e As EventArgs) Handles CBPathProfile.CheckedChanged
+    Private Sub CBPathProfile_CheckedChanged(sender As Object, e As EventArgs) Handles CBPathProfile.CheckedChanged
         If GoogleData.PathDistanceM > 0 Then Create_Chart(GoogleData)
     End Sub
     Private Sub CBfresnelzone60_CheckedChanged(sender As Object, e As EventArgs) Handles CBfresnelzone60.CheckedChanged
@@ -119,7 +119,7 @@ Partial Public Class MainWindow
         If GoogleData.PathDistanceM > 0 Then Create_Chart2(GoogleData, GoogleData.Workingdatapoint)
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles AEquimentbutton.Click
+    Private Sub AEquimentbutton_Click(sender As Object, e As EventArgs) Handles AEquimentbutton.Click
         EquipmentTab.Show()
     End Sub
 
@@ -136,7 +136,7 @@ Partial Public Class MainWindow
         AddorUpdateSite_B_Database(sitename2.SelectedIndex, "Site Updated")
     End Sub
 
-    Private Sub DataGridView3_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView3.CellClick
+    Private Sub DataGridView3_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView3.CellClick
         Dim googleMapsAPIStr As String
         Dim Lat As String
         Dim Lon As String

@@ -260,7 +260,7 @@ Partial Public Class MainWindow
 		
 	End Sub
 	
-	Private Sub AddSiteButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SiteAaddtodatabase.Click
+	Private Sub SiteAaddtodatabase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SiteAaddtodatabase.Click
 		
 		'Add a site to the database to make a repeater
 		'Build the databases
