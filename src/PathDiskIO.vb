@@ -9,21 +9,21 @@ Module PathDiskIO
     ''' closed.
     ''' </summary>
     Public Sub writePathFile(ByVal message As String)
-        Dim strSaveString As String = ""
+        Dim backupFile As String = ""
         ' Example: C:\Links\plan.csv gives C:\Links\plan_Backup.csv, and PLAN.CSV gives
         ' PLAN_Backup.CSV, so the backup never takes the table's own name.
-        strSaveString = Path.ChangeExtension(PathDatabaseName, Nothing) & "_Backup" & Path.GetExtension(PathDatabaseName)
+        backupFile = Path.ChangeExtension(PathDatabaseName, Nothing) & "_Backup" & Path.GetExtension(PathDatabaseName)
         Dim writer As StreamWriter = Nothing
         Try
 
             ' File.Copy without an overwrite flag throws when the target exists, so the old backup
             ' has to be deleted before the new copy is made. A backup is replaced only when there
             ' is a table to copy over it.
-            If File.Exists(strSaveString) AndAlso File.Exists(PathDatabaseName) Then
-                File.Delete(strSaveString)
-                File.Copy(PathDatabaseName, strSaveString)
+            If File.Exists(backupFile) AndAlso File.Exists(PathDatabaseName) Then
+                File.Delete(backupFile)
+                File.Copy(PathDatabaseName, backupFile)
             ElseIf File.Exists(PathDatabaseName) Then
-                File.Copy(PathDatabaseName, strSaveString)
+                File.Copy(PathDatabaseName, backupFile)
             End If
             ' From here on, the previous table exists only in the backup until the new file is
             ' complete.
@@ -36,79 +36,79 @@ Module PathDiskIO
             ' The header line comes from the header texts of columns 1 to 33; column 0 is never
             ' written. The row loop reads the same indexes, so both lists must follow the grid's
             ' column order.
-            Dim SiteName As String = MainWindow.DataGridView4.Columns(1).HeaderText
-            Dim Band As String = MainWindow.DataGridView4.Columns(2).HeaderText
-            Dim AB1ID As String = MainWindow.DataGridView4.Columns(3).HeaderText
-            Dim AAzimuth As String = MainWindow.DataGridView4.Columns(4).HeaderText
-            Dim AHAGL As String = MainWindow.DataGridView4.Columns(5).HeaderText
-            Dim AER As String = MainWindow.DataGridView4.Columns(6).HeaderText
-            Dim BB1ID As String = MainWindow.DataGridView4.Columns(7).HeaderText
-            Dim BAzimuth As String = MainWindow.DataGridView4.Columns(8).HeaderText
-            Dim BHAGL As String = MainWindow.DataGridView4.Columns(9).HeaderText
-            Dim BER As String = MainWindow.DataGridView4.Columns(10).HeaderText
-            Dim ArbAng As String = MainWindow.DataGridView4.Columns(11).HeaderText
-            Dim BrbAng As String = MainWindow.DataGridView4.Columns(12).HeaderText
-            Dim Mfg As String = MainWindow.DataGridView4.Columns(13).HeaderText
-            Dim Model As String = MainWindow.DataGridView4.Columns(14).HeaderText
-            Dim Capacity As String = MainWindow.DataGridView4.Columns(15).HeaderText
-            Dim AARC As String = MainWindow.DataGridView4.Columns(16).HeaderText
-            Dim BARC As String = MainWindow.DataGridView4.Columns(17).HeaderText
-            Dim ATxFreq As String = MainWindow.DataGridView4.Columns(18).HeaderText
-            Dim BTxFreq As String = MainWindow.DataGridView4.Columns(19).HeaderText
+            Dim Map As String = MainWindow.DataGridView4.Columns(1).HeaderText
+            Dim SiteIDA As String = MainWindow.DataGridView4.Columns(2).HeaderText
+            Dim SiteAName As String = MainWindow.DataGridView4.Columns(3).HeaderText
+            Dim RCA As String = MainWindow.DataGridView4.Columns(4).HeaderText
+            Dim SiteIDB As String = MainWindow.DataGridView4.Columns(5).HeaderText
+            Dim SiteBName As String = MainWindow.DataGridView4.Columns(6).HeaderText
+            Dim RCB As String = MainWindow.DataGridView4.Columns(7).HeaderText
+            Dim RadioType As String = MainWindow.DataGridView4.Columns(8).HeaderText
+            Dim Manufacture As String = MainWindow.DataGridView4.Columns(9).HeaderText
+            Dim Model As String = MainWindow.DataGridView4.Columns(10).HeaderText
+            Dim TXFreq As String = MainWindow.DataGridView4.Columns(11).HeaderText
+            Dim RXFreq As String = MainWindow.DataGridView4.Columns(12).HeaderText
+            Dim TXChannel As String = MainWindow.DataGridView4.Columns(13).HeaderText
+            Dim RXChannel As String = MainWindow.DataGridView4.Columns(14).HeaderText
+            Dim Bandwidth As String = MainWindow.DataGridView4.Columns(15).HeaderText
+            Dim ModulationType As String = MainWindow.DataGridView4.Columns(16).HeaderText
+            Dim DuplexSpacing As String = MainWindow.DataGridView4.Columns(17).HeaderText
+            Dim ReceiverSensitivity As String = MainWindow.DataGridView4.Columns(18).HeaderText
+            Dim FadeMargin As String = MainWindow.DataGridView4.Columns(19).HeaderText
             Dim PolH As String = MainWindow.DataGridView4.Columns(20).HeaderText
             Dim PolV As String = MainWindow.DataGridView4.Columns(21).HeaderText
             Dim ATPC As String = MainWindow.DataGridView4.Columns(22).HeaderText
-            Dim ModType As String = MainWindow.DataGridView4.Columns(23).HeaderText
-            Dim Portgrp As String = MainWindow.DataGridView4.Columns(24).HeaderText
-            Dim Device As String = MainWindow.DataGridView4.Columns(25).HeaderText
-            Dim AntID As String = MainWindow.DataGridView4.Columns(26).HeaderText
-            Dim TXPow As String = MainWindow.DataGridView4.Columns(27).HeaderText
-            Dim BAATPC As String = MainWindow.DataGridView4.Columns(28).HeaderText
-            Dim ABWDTH As String = MainWindow.DataGridView4.Columns(29).HeaderText
-            Dim TargetRSL As String = MainWindow.DataGridView4.Columns(30).HeaderText
-            Dim TXMask As String = MainWindow.DataGridView4.Columns(31).HeaderText
-            Dim EBMask As String = MainWindow.DataGridView4.Columns(32).HeaderText
-            Dim Comment As String = MainWindow.DataGridView4.Columns(33).HeaderText
+            Dim TargetRSL As String = MainWindow.DataGridView4.Columns(23).HeaderText
+            Dim RadioATXPower As String = MainWindow.DataGridView4.Columns(24).HeaderText
+            Dim RadioAAntGain As String = MainWindow.DataGridView4.Columns(25).HeaderText
+            Dim RadioAAntType As String = MainWindow.DataGridView4.Columns(26).HeaderText
+            Dim RadioAAntSize As String = MainWindow.DataGridView4.Columns(27).HeaderText
+            Dim RadioACableLoss As String = MainWindow.DataGridView4.Columns(28).HeaderText
+            Dim RadioBTXPower As String = MainWindow.DataGridView4.Columns(29).HeaderText
+            Dim RadioBAntGain As String = MainWindow.DataGridView4.Columns(30).HeaderText
+            Dim RadioBAntType As String = MainWindow.DataGridView4.Columns(31).HeaderText
+            Dim RadioBAntSize As String = MainWindow.DataGridView4.Columns(32).HeaderText
+            Dim RadioBCableLoss As String = MainWindow.DataGridView4.Columns(33).HeaderText
 
             ' Fields are joined with commas. A cell whose text holds a comma or a quote is written
             ' quoted by CsvField, so it stays one field when the file is read back.
-            writer.Write(SiteName)
+            writer.Write(Map)
             writer.Write(",")
-            writer.Write(Band)
+            writer.Write(SiteIDA)
             writer.Write(",")
-            writer.Write(AB1ID)
+            writer.Write(SiteAName)
             writer.Write(",")
-            writer.Write(AAzimuth)
+            writer.Write(RCA)
             writer.Write(",")
-            writer.Write(AHAGL)
+            writer.Write(SiteIDB)
             writer.Write(",")
-            writer.Write(AER)
+            writer.Write(SiteBName)
             writer.Write(",")
-            writer.Write(BB1ID)
+            writer.Write(RCB)
             writer.Write(",")
-            writer.Write(BAzimuth)
+            writer.Write(RadioType)
             writer.Write(",")
-            writer.Write(BHAGL)
-            writer.Write(",")
-            writer.Write(BER)
-            writer.Write(",")
-            writer.Write(ArbAng)
-            writer.Write(",")
-            writer.Write(BrbAng)
-            writer.Write(",")
-            writer.Write(Mfg)
+            writer.Write(Manufacture)
             writer.Write(",")
             writer.Write(Model)
             writer.Write(",")
-            writer.Write(Capacity)
+            writer.Write(TXFreq)
             writer.Write(",")
-            writer.Write(AARC)
+            writer.Write(RXFreq)
             writer.Write(",")
-            writer.Write(BARC)
+            writer.Write(TXChannel)
             writer.Write(",")
-            writer.Write(ATxFreq)
+            writer.Write(RXChannel)
             writer.Write(",")
-            writer.Write(BTxFreq)
+            writer.Write(Bandwidth)
+            writer.Write(",")
+            writer.Write(ModulationType)
+            writer.Write(",")
+            writer.Write(DuplexSpacing)
+            writer.Write(",")
+            writer.Write(ReceiverSensitivity)
+            writer.Write(",")
+            writer.Write(FadeMargin)
             writer.Write(",")
             writer.Write(PolH)
             writer.Write(",")
@@ -116,53 +116,53 @@ Module PathDiskIO
             writer.Write(",")
             writer.Write(ATPC)
             writer.Write(",")
-            writer.Write(ModType)
-            writer.Write(",")
-            writer.Write(Portgrp)
-            writer.Write(",")
-            writer.Write(Device)
-            writer.Write(",")
-            writer.Write(AntID)
-            writer.Write(",")
-            writer.Write(TXPow)
-            writer.Write(",")
-            writer.Write(BAATPC)
-            writer.Write(",")
-            writer.Write(ABWDTH)
-            writer.Write(",")
             writer.Write(TargetRSL)
             writer.Write(",")
-            writer.Write(TXMask)
+            writer.Write(RadioATXPower)
             writer.Write(",")
-            writer.Write(EBMask)
+            writer.Write(RadioAAntGain)
             writer.Write(",")
-            writer.WriteLine(Comment)
+            writer.Write(RadioAAntType)
+            writer.Write(",")
+            writer.Write(RadioAAntSize)
+            writer.Write(",")
+            writer.Write(RadioACableLoss)
+            writer.Write(",")
+            writer.Write(RadioBTXPower)
+            writer.Write(",")
+            writer.Write(RadioBAntGain)
+            writer.Write(",")
+            writer.Write(RadioBAntType)
+            writer.Write(",")
+            writer.Write(RadioBAntSize)
+            writer.Write(",")
+            writer.WriteLine(RadioBCableLoss)
 
             ' The last grid row is never written. A grid with zero or one rows produces a file
             ' that holds only the header line.
             For i As Integer = 0 To (MainWindow.DataGridView4.RowCount - 2)
                 ' The first field of every data row is always "F", whatever column 1 holds.
-                SiteName = "F"
+                Map = "F"
                 ' Cell values are converted to String by CsvField. A cell whose value is Nothing
                 ' becomes an empty field.
-                Band = CsvField(MainWindow.DataGridView4.Item(2, i).Value)
-                AB1ID = CsvField(MainWindow.DataGridView4.Item(3, i).Value)
-                AAzimuth = CsvField(MainWindow.DataGridView4.Item(4, i).Value)
-                AHAGL = CsvField(MainWindow.DataGridView4.Item(5, i).Value)
-                AER = CsvField(MainWindow.DataGridView4.Item(6, i).Value)
-                BB1ID = CsvField(MainWindow.DataGridView4.Item(7, i).Value)
-                BAzimuth = CsvField(MainWindow.DataGridView4.Item(8, i).Value)
-                BHAGL = CsvField(MainWindow.DataGridView4.Item(9, i).Value)
-                BER = CsvField(MainWindow.DataGridView4.Item(10, i).Value)
-                ArbAng = CsvField(MainWindow.DataGridView4.Item(11, i).Value)
-                BrbAng = CsvField(MainWindow.DataGridView4.Item(12, i).Value)
-                Mfg = CsvField(MainWindow.DataGridView4.Item(13, i).Value)
-                Model = CsvField(MainWindow.DataGridView4.Item(14, i).Value)
-                Capacity = CsvField(MainWindow.DataGridView4.Item(15, i).Value)
-                AARC = CsvField(MainWindow.DataGridView4.Item(16, i).Value)
-                BARC = CsvField(MainWindow.DataGridView4.Item(17, i).Value)
-                ATxFreq = CsvField(MainWindow.DataGridView4.Item(18, i).Value)
-                BTxFreq = CsvField(MainWindow.DataGridView4.Item(19, i).Value)
+                SiteIDA = CsvField(MainWindow.DataGridView4.Item(2, i).Value)
+                SiteAName = CsvField(MainWindow.DataGridView4.Item(3, i).Value)
+                RCA = CsvField(MainWindow.DataGridView4.Item(4, i).Value)
+                SiteIDB = CsvField(MainWindow.DataGridView4.Item(5, i).Value)
+                SiteBName = CsvField(MainWindow.DataGridView4.Item(6, i).Value)
+                RCB = CsvField(MainWindow.DataGridView4.Item(7, i).Value)
+                RadioType = CsvField(MainWindow.DataGridView4.Item(8, i).Value)
+                Manufacture = CsvField(MainWindow.DataGridView4.Item(9, i).Value)
+                Model = CsvField(MainWindow.DataGridView4.Item(10, i).Value)
+                TXFreq = CsvField(MainWindow.DataGridView4.Item(11, i).Value)
+                RXFreq = CsvField(MainWindow.DataGridView4.Item(12, i).Value)
+                TXChannel = CsvField(MainWindow.DataGridView4.Item(13, i).Value)
+                RXChannel = CsvField(MainWindow.DataGridView4.Item(14, i).Value)
+                Bandwidth = CsvField(MainWindow.DataGridView4.Item(15, i).Value)
+                ModulationType = CsvField(MainWindow.DataGridView4.Item(16, i).Value)
+                DuplexSpacing = CsvField(MainWindow.DataGridView4.Item(17, i).Value)
+                ReceiverSensitivity = CsvField(MainWindow.DataGridView4.Item(18, i).Value)
+                FadeMargin = CsvField(MainWindow.DataGridView4.Item(19, i).Value)
                 ' These three columns are looked up by name, not by index, so the grid must keep
                 ' columns named PolH, PolV and ATPC. An empty cell compares as False and is
                 ' written as "F".
@@ -181,54 +181,54 @@ Module PathDiskIO
                 Else
                     ATPC = "F"
                 End If
-                ModType = CsvField(MainWindow.DataGridView4.Item(23, i).Value)
-                Portgrp = CsvField(MainWindow.DataGridView4.Item(24, i).Value)
-                Device = CsvField(MainWindow.DataGridView4.Item(25, i).Value)
-                AntID = CsvField(MainWindow.DataGridView4.Item(26, i).Value)
-                TXPow = CsvField(MainWindow.DataGridView4.Item(27, i).Value)
-                BAATPC = CsvField(MainWindow.DataGridView4.Item(28, i).Value)
-                ABWDTH = CsvField(MainWindow.DataGridView4.Item(29, i).Value)
-                TargetRSL = CsvField(MainWindow.DataGridView4.Item(30, i).Value)
-                TXMask = CsvField(MainWindow.DataGridView4.Item(31, i).Value)
-                EBMask = CsvField(MainWindow.DataGridView4.Item(32, i).Value)
-                Comment = CsvField(MainWindow.DataGridView4.Item(33, i).Value)
-                writer.Write(SiteName)
+                TargetRSL = CsvField(MainWindow.DataGridView4.Item(23, i).Value)
+                RadioATXPower = CsvField(MainWindow.DataGridView4.Item(24, i).Value)
+                RadioAAntGain = CsvField(MainWindow.DataGridView4.Item(25, i).Value)
+                RadioAAntType = CsvField(MainWindow.DataGridView4.Item(26, i).Value)
+                RadioAAntSize = CsvField(MainWindow.DataGridView4.Item(27, i).Value)
+                RadioACableLoss = CsvField(MainWindow.DataGridView4.Item(28, i).Value)
+                RadioBTXPower = CsvField(MainWindow.DataGridView4.Item(29, i).Value)
+                RadioBAntGain = CsvField(MainWindow.DataGridView4.Item(30, i).Value)
+                RadioBAntType = CsvField(MainWindow.DataGridView4.Item(31, i).Value)
+                RadioBAntSize = CsvField(MainWindow.DataGridView4.Item(32, i).Value)
+                RadioBCableLoss = CsvField(MainWindow.DataGridView4.Item(33, i).Value)
+                writer.Write(Map)
                 writer.Write(",")
-                writer.Write(Band)
+                writer.Write(SiteIDA)
                 writer.Write(",")
-                writer.Write(AB1ID)
+                writer.Write(SiteAName)
                 writer.Write(",")
-                writer.Write(AAzimuth)
+                writer.Write(RCA)
                 writer.Write(",")
-                writer.Write(AHAGL)
+                writer.Write(SiteIDB)
                 writer.Write(",")
-                writer.Write(AER)
+                writer.Write(SiteBName)
                 writer.Write(",")
-                writer.Write(BB1ID)
+                writer.Write(RCB)
                 writer.Write(",")
-                writer.Write(BAzimuth)
+                writer.Write(RadioType)
                 writer.Write(",")
-                writer.Write(BHAGL)
-                writer.Write(",")
-                writer.Write(BER)
-                writer.Write(",")
-                writer.Write(ArbAng)
-                writer.Write(",")
-                writer.Write(BrbAng)
-                writer.Write(",")
-                writer.Write(Mfg)
+                writer.Write(Manufacture)
                 writer.Write(",")
                 writer.Write(Model)
                 writer.Write(",")
-                writer.Write(Capacity)
+                writer.Write(TXFreq)
                 writer.Write(",")
-                writer.Write(AARC)
+                writer.Write(RXFreq)
                 writer.Write(",")
-                writer.Write(BARC)
+                writer.Write(TXChannel)
                 writer.Write(",")
-                writer.Write(ATxFreq)
+                writer.Write(RXChannel)
                 writer.Write(",")
-                writer.Write(BTxFreq)
+                writer.Write(Bandwidth)
+                writer.Write(",")
+                writer.Write(ModulationType)
+                writer.Write(",")
+                writer.Write(DuplexSpacing)
+                writer.Write(",")
+                writer.Write(ReceiverSensitivity)
+                writer.Write(",")
+                writer.Write(FadeMargin)
                 writer.Write(",")
                 writer.Write(PolH)
                 writer.Write(",")
@@ -236,27 +236,27 @@ Module PathDiskIO
                 writer.Write(",")
                 writer.Write(ATPC)
                 writer.Write(",")
-                writer.Write(ModType)
-                writer.Write(",")
-                writer.Write(Portgrp)
-                writer.Write(",")
-                writer.Write(Device)
-                writer.Write(",")
-                writer.Write(AntID)
-                writer.Write(",")
-                writer.Write(TXPow)
-                writer.Write(",")
-                writer.Write(BAATPC)
-                writer.Write(",")
-                writer.Write(ABWDTH)
-                writer.Write(",")
                 writer.Write(TargetRSL)
                 writer.Write(",")
-                writer.Write(TXMask)
+                writer.Write(RadioATXPower)
                 writer.Write(",")
-                writer.Write(EBMask)
+                writer.Write(RadioAAntGain)
                 writer.Write(",")
-                writer.WriteLine(Comment)
+                writer.Write(RadioAAntType)
+                writer.Write(",")
+                writer.Write(RadioAAntSize)
+                writer.Write(",")
+                writer.Write(RadioACableLoss)
+                writer.Write(",")
+                writer.Write(RadioBTXPower)
+                writer.Write(",")
+                writer.Write(RadioBAntGain)
+                writer.Write(",")
+                writer.Write(RadioBAntType)
+                writer.Write(",")
+                writer.Write(RadioBAntSize)
+                writer.Write(",")
+                writer.WriteLine(RadioBCableLoss)
             Next
 
             ' Close flushes the buffered text to disk, so the success message is shown only after
