@@ -18,101 +18,101 @@ Partial Public Class MainWindow
     Public Sub AddorUpdateSite_A_Database(SELIndex As Integer, Message As String)
 
         Dim profileSiteName As String = ""
-        Dim adressNum, profileAdress, Cityname, site1Code As String
+        Dim siteNameTitle, latdegTitle, latminTitle, lonsecTitle As String
         Dim lat As Integer
         Dim latSec, lonSec, dlat, dlon As Double
-        Dim profileCity As String
+        Dim latsecTitle As String
         Dim site1ELEV As Double
         Dim alt As String
-        Dim flagA As Boolean
-        Dim SiteHemisGE1 As Char
-        Dim SiteHemisGAMSL1 As Char
-        Dim TH21 As Double
-        Dim profileState As String
+        Dim inputsValid As Boolean
+        Dim SiteHemisEW1 As Char
+        Dim SiteHemisNS1 As Char
+        Dim site1Height As Double
+        Dim eorwTitle As String
         Dim ID_counter As Integer
-        Dim azi As Double
-        Dim dist As String
+        Dim site1_amsl As Double
+        Dim dlonTitle As String
         Dim siteIDTitle, norsTitle, londegTitle, lonminTitle, dlatTitle, towerTitle, geTitle, amslTitle As String
         Dim responseData As String
         Dim lon As Integer
         Dim latMin, lonMin As Integer
         Dim SelectedRow As Integer
-        ' flagA gathers every check below, so each empty or non-numeric box shows its own message,
+        ' inputsValid gathers every check below, so each empty or non-numeric box shows its own message,
         ' and nothing is added or saved unless all checks pass.
-        flagA = True
+        inputsValid = True
 
         If Sitename1.Text <> "" Then
             profileSiteName = Sitename1.Text
         Else
             MessageBox.Show("Please Name your Site")
-            flagA = False
+            inputsValid = False
         End If
 
         If IsNumeric(Lat1deg.Text) Then
             lat = Lat1deg.Text
         Else
             MessageBox.Show("Site A latitude Deg box needs a value")
-            flagA = False
+            inputsValid = False
         End If
         If IsNumeric(Lat1Min.Text) Then
             latMin = Lat1Min.Text
         Else
             MessageBox.Show("Site A latitude Min box needs a value")
-            flagA = False
+            inputsValid = False
         End If
         If IsNumeric(lat1sec.Text) Then
             latSec = lat1sec.Text
         Else
             MessageBox.Show("Site A latitude Sec box needs a value")
-            flagA = False
+            inputsValid = False
         End If
         If IsNumeric(lon1deg.Text) Then
             lon = lon1deg.Text
         Else
             MessageBox.Show("Site A longitude Deg box needs a value")
-            flagA = False
+            inputsValid = False
         End If
         If IsNumeric(lon1min.Text) Then
             lonMin = lon1min.Text
         Else
             MessageBox.Show("Site A longitude Min box needs a value")
-            flagA = False
+            inputsValid = False
         End If
         If IsNumeric(lon1sec.Text) Then
             lonSec = lon1sec.Text
         Else
             MessageBox.Show("Site A longitude Sec box needs a value")
-            flagA = False
+            inputsValid = False
         End If
         If IsNumeric(site1TH.Text) Then
-            TH21 = site1TH.Text
+            site1Height = site1TH.Text
         Else
             MessageBox.Show("Site A Tower Height box needs a value")
-            flagA = False
+            inputsValid = False
         End If
         ' Any choice other than "North (+)" stores "S". The sign of the decimal latitude is
         ' applied separately further down.
         If Site1NorS.Text = "North (+)" Then
-            SiteHemisGAMSL1 = "N"
+            SiteHemisNS1 = "N"
         Else
             dlat = dlat * -1
-            SiteHemisGAMSL1 = "S"
+            SiteHemisNS1 = "S"
         End If
         If Site1EorW.Text = "East (+)" Then
-            SiteHemisGE1 = "E"
+            SiteHemisEW1 = "E"
         Else
             dlon = dlon * -1
-            SiteHemisGE1 = "W"
+            SiteHemisEW1 = "W"
         End If
         If Site1NorS.Text = "N or S" Then
             MessageBox.Show("Please Pick a North or South Hemisphere")
-            flagA = False
+            inputsValid = False
         End If
         If Site1EorW.Text = "E or W" Then
             MessageBox.Show("Please Pick a East or West Hemisphere")
-            flagA = False
+            inputsValid = False
         End If
-        If flagA = False Then Exit Sub
+        If inputsValid = False Then Exit Sub
         ' Degrees, minutes and seconds become decimal degrees. For example, 40° 30' 36" gives 40 +
         ' 30/60 + 36/3600 = 40.51.
         MathFunctions.lat1 = CDbl(Lat1deg.Text) + CDbl(Lat1Min.Text) / 60 + CDbl(lat1sec.Text) / 3600
@@ -166,7 +166,7 @@ Partial Public Class MainWindow
         site1ge.Text = CStr(Math.Round(site1ELEV, 2))
 
         ' Everything below this point runs only when all the input checks passed.
-        If flagA = True Then
+        If inputsValid = True Then
 
             ' The next ID is the saved counter plus one. The counter is stored on an add and on an
             ' update alike, so the row written here and the next site added never share an ID.
@@ -178,7 +178,7 @@ Partial Public Class MainWindow
 
                 ' The argument order must match grid columns 0 to 14, which is also the order the
                 ' file is written in.
-                DataGridView3.Rows.Add(ID_counter, profileSiteName, lat, latMin, latSec, SiteHemisGAMSL1, lon, lonMin, lonSec, SiteHemisGE1, dlat, dlon, TH21, site1ELEV, azi)
+                DataGridView3.Rows.Add(ID_counter, profileSiteName, lat, latMin, latSec, SiteHemisNS1, lon, lonMin, lonSec, SiteHemisEW1, dlat, dlon, site1Height, site1ELEV, site1_amsl)
             Else
                 My.Settings.SiteIDcounter = ID_counter
                 SelectedRow = SELIndex
@@ -190,17 +190,17 @@ Partial Public Class MainWindow
                     DataGridView3.Item("LatDeg", SelectedRow).Value = lat
                     DataGridView3.Item("LatMin", SelectedRow).Value = latMin
                     DataGridView3.Item("LatSec", SelectedRow).Value = latSec
-                    DataGridView3.Item("NorS", SelectedRow).Value = SiteHemisGAMSL1
+                    DataGridView3.Item("NorS", SelectedRow).Value = SiteHemisNS1
                     DataGridView3.Item("LonDeg", SelectedRow).Value = lon
                     DataGridView3.Item("LonMin", SelectedRow).Value = lonMin
                     DataGridView3.Item("LonSec", SelectedRow).Value = lonSec
-                    DataGridView3.Item("EorW", SelectedRow).Value = SiteHemisGE1
+                    DataGridView3.Item("EorW", SelectedRow).Value = SiteHemisEW1
                     DataGridView3.Item("Dlat", SelectedRow).Value = dlat
                     DataGridView3.Item("Dlon", SelectedRow).Value = dlon
-                    DataGridView3.Item("TowerHeight", SelectedRow).Value = TH21
+                    DataGridView3.Item("TowerHeight", SelectedRow).Value = site1Height
                     DataGridView3.Item("GE", SelectedRow).Value = site1ELEV
-                    ' azi is never assigned in this method, so this column always gets 0.
-                    DataGridView3.Item("AMSL_", SelectedRow).Value = azi
+                    ' site1_amsl is never assigned in this method, so this column always gets 0.
+                    DataGridView3.Item("AMSL_", SelectedRow).Value = site1_amsl
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
@@ -237,25 +237,25 @@ Partial Public Class MainWindow
                     ' The header line takes the grid's column header texts in column order, so the
                     ' file's columns line up with the row values written below.
                     siteIDTitle = DataGridView3.Columns(0).HeaderText
-                    adressNum = DataGridView3.Columns(1).HeaderText
-                    profileAdress = DataGridView3.Columns(2).HeaderText
-                    Cityname = DataGridView3.Columns(3).HeaderText
-                    profileCity = DataGridView3.Columns(4).HeaderText
+                    siteNameTitle = DataGridView3.Columns(1).HeaderText
+                    latdegTitle = DataGridView3.Columns(2).HeaderText
+                    latminTitle = DataGridView3.Columns(3).HeaderText
+                    latsecTitle = DataGridView3.Columns(4).HeaderText
                     norsTitle = DataGridView3.Columns(5).HeaderText
                     londegTitle = DataGridView3.Columns(6).HeaderText
                     lonminTitle = DataGridView3.Columns(7).HeaderText
-                    site1Code = DataGridView3.Columns(8).HeaderText
-                    profileState = DataGridView3.Columns(9).HeaderText
+                    lonsecTitle = DataGridView3.Columns(8).HeaderText
+                    eorwTitle = DataGridView3.Columns(9).HeaderText
                     dlatTitle = DataGridView3.Columns(10).HeaderText
-                    dist = DataGridView3.Columns(11).HeaderText
+                    dlonTitle = DataGridView3.Columns(11).HeaderText
                     towerTitle = DataGridView3.Columns(12).HeaderText
                     geTitle = DataGridView3.Columns(13).HeaderText
                     amslTitle = DataGridView3.Columns(14).HeaderText
-                    Dim Sitecolumntitles As String = siteIDTitle & "," & adressNum & "," & profileAdress & "," & Cityname & "," & _
-                    profileCity & "," & _
-                    norsTitle & "," & londegTitle & "," & lonminTitle & "," & site1Code & "," & _
-                    profileState & "," & _
-                    dlatTitle & "," & dist & "," & _
+                    Dim Sitecolumntitles As String = siteIDTitle & "," & siteNameTitle & "," & latdegTitle & "," & latminTitle & "," & _
+                    latsecTitle & "," & _
+                    norsTitle & "," & londegTitle & "," & lonminTitle & "," & lonsecTitle & "," & _
+                    eorwTitle & "," & _
+                    dlatTitle & "," & dlonTitle & "," & _
                     towerTitle & "," & _
                     geTitle & "," & amslTitle
 
@@ -270,29 +270,29 @@ Partial Public Class MainWindow
                         lat = DataGridView3.Item(2, l).Value
                         latMin = DataGridView3.Item(3, l).Value
                         latSec = DataGridView3.Item(4, l).Value
-                        SiteHemisGAMSL1 = DataGridView3.Item(5, l).Value
+                        SiteHemisNS1 = DataGridView3.Item(5, l).Value
                         lon = DataGridView3.Item(6, l).Value
                         lonMin = DataGridView3.Item(7, l).Value
                         lonSec = DataGridView3.Item(8, l).Value
-                        SiteHemisGE1 = DataGridView3.Item(9, l).Value
+                        SiteHemisEW1 = DataGridView3.Item(9, l).Value
                         dlat = DataGridView3.Item(10, l).Value
                         dlon = DataGridView3.Item(11, l).Value
-                        TH21 = DataGridView3.Item(12, l).Value
+                        site1Height = DataGridView3.Item(12, l).Value
                         site1ELEV = DataGridView3.Item(13, l).Value
-                        azi = DataGridView3.Item(14, l).Value
+                        site1_amsl = DataGridView3.Item(14, l).Value
 
                         ' Each row uses the same 15-field order as the header line. The name and the
                         ' decimal numbers go through CsvField, so a comma in them stays in its field.
-                        Dim columntitles As String = ID_counter & "," & CsvField(profileSiteName) & "," & lat & "," & latMin & "," & CsvField(latSec) & "," & _
-                        SiteHemisGAMSL1 & "," & _
+                        Dim siteData As String = ID_counter & "," & CsvField(profileSiteName) & "," & lat & "," & latMin & "," & CsvField(latSec) & "," & _
+                        SiteHemisNS1 & "," & _
                         lon & "," & lonMin & "," & _
                         CsvField(lonSec) & "," & _
-                        SiteHemisGE1 & "," & _
+                        SiteHemisEW1 & "," & _
                         CsvField(dlat) & "," & CsvField(dlon) & "," & _
-                        CsvField(TH21) & "," & _
-                        CsvField(site1ELEV) & "," & CsvField(azi)
+                        CsvField(site1Height) & "," & _
+                        CsvField(site1ELEV) & "," & CsvField(site1_amsl)
 
-                        writeSites.WriteLine(columntitles)
+                        writeSites.WriteLine(siteData)
 
 
                     Next

@@ -12,7 +12,7 @@ Partial Public Class MainWindow
         Dim site2lon As Integer
         Dim site2lonmin As Integer
         Dim site2lonsec As Double
-        Dim site2_comingfrom As Double
+        Dim site2_amsl As Double
         Dim site2Height As Double
         Dim site2Elev As Double
         Dim file As IO.StreamReader
@@ -20,7 +20,7 @@ Partial Public Class MainWindow
         ' True means every input passed so far. Each failed check clears it and still lets the
         ' remaining checks show their messages. After the hemisphere checks the method stops if it
         ' is cleared, so nothing is converted, looked up, added or saved.
-        Dim neg As Boolean = True
+        Dim inputsValid As Boolean = True
         Dim url As String
         Dim site2 As String = ""
         Dim Site2ID As Integer
@@ -30,7 +30,7 @@ Partial Public Class MainWindow
             site2 = sitename2.Text
         Else
             MessageBox.Show("Please Name your Site")
-            neg = False
+            inputsValid = False
         End If
 
         'getting the site2 degree entered value
@@ -38,7 +38,7 @@ Partial Public Class MainWindow
             site2deg = lat2deg.Text
         Else
             MessageBox.Show("Site B latitude Deg box needs a value")
-            neg = False
+            inputsValid = False
         End If
 
         'getting the site2 min 
@@ -46,7 +46,7 @@ Partial Public Class MainWindow
             site2min = lat2min.Text
         Else
             MessageBox.Show("Site B latitude Min box needs a value")
-            neg = False
+            inputsValid = False
         End If
 
         'getting the site2 sec
@@ -54,14 +54,14 @@ Partial Public Class MainWindow
             site2sec = lat2sec.Text
         Else
             MessageBox.Show("Site B latitude Sec box needs a value")
-            neg = False
+            inputsValid = False
         End If
 
         If IsNumeric(lon2deg.Text) Then
             site2lon = lon2deg.Text
         Else
             MessageBox.Show("Site B longitude Deg box needs a value")
-            neg = False
+            inputsValid = False
         End If
 
         'getting the site2 min 
@@ -69,7 +69,7 @@ Partial Public Class MainWindow
             site2lonmin = lon2min.Text
         Else
             MessageBox.Show("Site B longitude Min box needs a value")
-            neg = False
+            inputsValid = False
         End If
 
         'getting the site2 sec
@@ -77,13 +77,13 @@ Partial Public Class MainWindow
             site2lonsec = lon2sec.Text
         Else
             MessageBox.Show("Site B longitude Sec box needs a value")
-            neg = False
+            inputsValid = False
         End If
         If IsNumeric(site2TH.Text) Then
             site2Height = site2TH.Text
         Else
             MessageBox.Show("Site B Tower Height box needs a value")
-            neg = False
+            inputsValid = False
         End If
 
 
@@ -109,13 +109,13 @@ Partial Public Class MainWindow
         ' Clearing the flag keeps that guess out of the grid and file.
         If Site2NorS.Text = "N or S" Then
             MessageBox.Show("Please Pick a North or South Hemisphere")
-            neg = False
+            inputsValid = False
         End If
         If Site2EorW.Text = "E or W" Then
             MessageBox.Show("Please Pick a East or West Hemisphere")
-            neg = False
+            inputsValid = False
         End If
-        If neg = False Then Exit Sub
+        If inputsValid = False Then Exit Sub
 
         ''calculating the decimals for each lat and lon
         MathFunctions.lat2 = lat2deg.Text + lat2min.Text / 60 + lat2sec.Text / 3600
@@ -173,7 +173,7 @@ Partial Public Class MainWindow
 
         Dim streamWriter As System.IO.StreamWriter = Nothing
         ''if the positive flag is still raised,
-        If neg Then
+        If inputsValid Then
 
             ' The new ID is the counter plus one. Both the add and the overwrite store it back into
             ' SiteIDcounter, so no two rows get the same ID.
@@ -189,7 +189,7 @@ Partial Public Class MainWindow
                     ' The argument order must match grid columns 0 to 14, because the CSV writer
                     ' below reads these cells back by index.
                     .Add(Site2ID, site2, site2deg, site2min, site2sec, site2ns, site2lon,
-                         site2lonmin, site2lonsec, site2ew, lat2, lon2, site2Height, site2Elev, site2_comingfrom)
+                         site2lonmin, site2lonsec, site2ew, lat2, lon2, site2Height, site2Elev, site2_amsl)
 
                 End With
             Else
@@ -230,7 +230,7 @@ Partial Public Class MainWindow
                         ''set ge for location 2
                         .Item("GE", ndx).Value = site2Elev
                         ''set AMSL for location 2
-                        .Item("AMSL_", ndx).Value = site2_comingfrom
+                        .Item("AMSL_", ndx).Value = site2_amsl
 
 
                     End With
@@ -281,8 +281,8 @@ Partial Public Class MainWindow
                     Dim Columndlat As String
                     Dim Columndlon As String
                     Dim ColumnGE As String
-                    Dim ColumnAMSL_ As String
                     Dim ColumnHT As String
+                    Dim ColumnAMSL_ As String
 
                     ''capturing all the columns with Headertext
                     Columnsiteid = DataGridView3.Columns(0).HeaderText
@@ -297,16 +297,16 @@ Partial Public Class MainWindow
                     ColumnEW = DataGridView3.Columns(9).HeaderText
                     Columndlat = DataGridView3.Columns(10).HeaderText
                     Columndlon = DataGridView3.Columns(11).HeaderText
-                    ColumnAMSL_ = DataGridView3.Columns(12).HeaderText
+                    ColumnHT = DataGridView3.Columns(12).HeaderText
                     ColumnGE = DataGridView3.Columns(13).HeaderText
-                    ColumnHT = DataGridView3.Columns(14).HeaderText
+                    ColumnAMSL_ = DataGridView3.Columns(14).HeaderText
 
                     ' The header uses each column's HeaderText in index order 0 to 14, the same
                     ' indices the data rows use, so the labels stay aligned with the values.
                     Dim SiteNamesHeader As String = Columnsiteid & "," & Columnlocationname & "," & Columnlatdeg & "," & Columnlatmin & "," & Columnlatsec & "," &
                         ColumnNS & "," & Columnlondeg & "," & Columnlonmin & "," & Columnlonsec & "," &
-                        ColumnEW & "," & Columndlat & "," & Columndlon & "," & ColumnAMSL_ & "," &
-                        ColumnGE & "," & ColumnHT
+                        ColumnEW & "," & Columndlat & "," & Columndlon & "," & ColumnHT & "," &
+                        ColumnGE & "," & ColumnAMSL_
                     streamWriter.WriteLine(SiteNamesHeader)
                     ''cycle through the datagridview and read the values of every column.
                     For k2 = 0 To DataGridView3.RowCount - 2
@@ -327,12 +327,12 @@ Partial Public Class MainWindow
                         lon2 = DataGridView3.Item(11, k2).Value
                         site2Height = DataGridView3.Item(12, k2).Value
                         site2Elev = DataGridView3.Item(13, k2).Value
-                        site2_comingfrom = DataGridView3.Item(14, k2).Value
+                        site2_amsl = DataGridView3.Item(14, k2).Value
 
                         Dim Site2Data As String = Site2ID & "," & CsvField(site2) & "," & site2deg & "," & site2min & "," & CsvField(site2sec) & "," &
                         site2ns & "," & site2lon & "," & site2lonmin & "," & CsvField(site2lonsec) & "," &
                         site2ew & "," & CsvField(lat2) & "," & CsvField(lon2) & "," & CsvField(site2Height) & "," &
-                        CsvField(site2Elev) & "," & CsvField(site2_comingfrom)
+                        CsvField(site2Elev) & "," & CsvField(site2_amsl)
                         streamWriter.WriteLine(Site2Data)
                     Next
                     streamWriter.Close()
