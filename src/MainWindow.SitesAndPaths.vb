@@ -236,42 +236,42 @@ Partial Public Class MainWindow
                         SitesFile = New System.IO.StreamWriter(SiteFileName)
 
 
-                        Dim tmpstring1 As String
-                        Dim tmpstring2 As String
-                        Dim tmpstring3 As String
-                        Dim tmpstring4 As String
-                        Dim tmpstring5 As String
-                        Dim tmpstring6 As String
-                        Dim tmpstring7 As String
-                        Dim tmpstring8 As String
-                        Dim tmpstring9 As String
-                        Dim tmpstring10 As String
-                        Dim tmpstring11 As String
-                        Dim tmpstring12 As String
-                        Dim tmpstring13 As String
-                        Dim tmpstring14 As String
-                        Dim tmpstring15 As String
+                        Dim Columnsiteid As String
+                        Dim Columnlocationname As String
+                        Dim Columnlatdeg As String
+                        Dim Columnlatmin As String
+                        Dim Columnlatsec As String
+                        Dim ColumnNS As String
+                        Dim Columnlondeg As String
+                        Dim Columnlonmin As String
+                        Dim Columnlonsec As String
+                        Dim ColumnEW As String
+                        Dim Columndlat As String
+                        Dim Columndlon As String
+                        Dim ColumnHT As String
+                        Dim ColumnGE As String
+                        Dim ColumnAMSL_ As String
 
                         ' The header line takes the text of the first 15 columns. The row loop
                         ' writes the same 15 columns in the same order, so both must change
                         ' together.
-                        tmpstring1 = DataGridView3.Columns(0).HeaderText
-                        tmpstring2 = DataGridView3.Columns(1).HeaderText
-                        tmpstring3 = DataGridView3.Columns(2).HeaderText
-                        tmpstring4 = DataGridView3.Columns(3).HeaderText
-                        tmpstring5 = DataGridView3.Columns(4).HeaderText
-                        tmpstring6 = DataGridView3.Columns(5).HeaderText
-                        tmpstring7 = DataGridView3.Columns(6).HeaderText
-                        tmpstring8 = DataGridView3.Columns(7).HeaderText
-                        tmpstring9 = DataGridView3.Columns(8).HeaderText
-                        tmpstring10 = DataGridView3.Columns(9).HeaderText
-                        tmpstring11 = DataGridView3.Columns(10).HeaderText
-                        tmpstring12 = DataGridView3.Columns(11).HeaderText
-                        tmpstring13 = DataGridView3.Columns(12).HeaderText
-                        tmpstring14 = DataGridView3.Columns(13).HeaderText
-                        tmpstring15 = DataGridView3.Columns(14).HeaderText
-                        Dim Output1 As String = tmpstring1 + "," + tmpstring2 + "," + tmpstring3 + "," + tmpstring4 + "," + tmpstring5 + "," + tmpstring6 + "," + tmpstring7 + "," + tmpstring8 + "," + tmpstring9 + "," + tmpstring10 + "," + tmpstring11 + "," + tmpstring12 + "," + tmpstring13 + "," + tmpstring14 + "," + tmpstring15
-                        SitesFile.WriteLine(Output1)
+                        Columnsiteid = DataGridView3.Columns(0).HeaderText
+                        Columnlocationname = DataGridView3.Columns(1).HeaderText
+                        Columnlatdeg = DataGridView3.Columns(2).HeaderText
+                        Columnlatmin = DataGridView3.Columns(3).HeaderText
+                        Columnlatsec = DataGridView3.Columns(4).HeaderText
+                        ColumnNS = DataGridView3.Columns(5).HeaderText
+                        Columnlondeg = DataGridView3.Columns(6).HeaderText
+                        Columnlonmin = DataGridView3.Columns(7).HeaderText
+                        Columnlonsec = DataGridView3.Columns(8).HeaderText
+                        ColumnEW = DataGridView3.Columns(9).HeaderText
+                        Columndlat = DataGridView3.Columns(10).HeaderText
+                        Columndlon = DataGridView3.Columns(11).HeaderText
+                        ColumnHT = DataGridView3.Columns(12).HeaderText
+                        ColumnGE = DataGridView3.Columns(13).HeaderText
+                        ColumnAMSL_ = DataGridView3.Columns(14).HeaderText
+                        Dim siteLine As String = Columnsiteid + "," + Columnlocationname + "," + Columnlatdeg + "," + Columnlatmin + "," + Columnlatsec + "," + ColumnNS + "," + Columnlondeg + "," + Columnlonmin + "," + Columnlonsec + "," + ColumnEW + "," + Columndlat + "," + Columndlon + "," + ColumnHT + "," + ColumnGE + "," + ColumnAMSL_
+                        SitesFile.WriteLine(siteLine)
 
 
                         ' The last grid row is not written. With the grid's new-row entry enabled,
@@ -314,8 +314,8 @@ Partial Public Class MainWindow
                             tmpge = DataGridView3.Item(13, J).Value
                             tmpamsl = DataGridView3.Item(14, J).Value
 
-                            Output1 = tmpsiteid & "," & CsvField(tmpsitename) & "," & tmpdeg & "," & tmpmin & "," & CsvField(tmpsec) & "," & tmpNS & "," & tmplondeg & "," & tmplonmin & "," & CsvField(tmplonsec) & "," & tmpEW & "," & CsvField(tmpdec_lat) & "," & CsvField(tmpdec_lon) & "," & CsvField(tmpth) & "," & CsvField(tmpge) & "," & CsvField(tmpamsl)
-                            SitesFile.WriteLine(Output1)
+                            siteLine = tmpsiteid & "," & CsvField(tmpsitename) & "," & tmpdeg & "," & tmpmin & "," & CsvField(tmpsec) & "," & tmpNS & "," & tmplondeg & "," & tmplonmin & "," & CsvField(tmplonsec) & "," & tmpEW & "," & CsvField(tmpdec_lat) & "," & CsvField(tmpdec_lon) & "," & CsvField(tmpth) & "," & CsvField(tmpge) & "," & CsvField(tmpamsl)
+                            SitesFile.WriteLine(siteLine)
 
                         Next
 
@@ -350,7 +350,7 @@ Partial Public Class MainWindow
         Dim siteb As Boolean = False
         Dim siteaid As Integer
         Dim siteAname As String = ""
-        Dim siteidb As Integer
+        Dim sitebid As Integer
         Dim siteBname As String = ""
 
         While i < DataGridView3.RowCount And sitea = False  ' Until sitea has been found
@@ -371,7 +371,7 @@ Partial Public Class MainWindow
 
             If sitename2.Text = DataGridView3.Item("SiteName", i).Value And sitename2.Text <> "" Then
                 siteb = True
-                siteidb = DataGridView3.Item("SiteID", i).Value
+                sitebid = DataGridView3.Item("SiteID", i).Value
                 siteBname = DataGridView3.Item("SiteName", i).Value
             End If
 
@@ -389,7 +389,7 @@ Partial Public Class MainWindow
                 DataGridView4.Item("SiteIDA", rownum).Value = siteaid
                 DataGridView4.Item("SiteAName", rownum).Value = siteAname
                 DataGridView4.Item("RCA", rownum).Value = PathEquiment.RC_A
-                DataGridView4.Item("SiteidB", rownum).Value = siteidb
+                DataGridView4.Item("SiteidB", rownum).Value = sitebid
                 DataGridView4.Item("SiteBName", rownum).Value = siteBname
                 DataGridView4.Item("RCB", rownum).Value = PathEquiment.RC_B
                 DataGridView4.Item("RadioType", rownum).Value = PathEquiment.RadioEquiment
