@@ -21,7 +21,7 @@ Public Class Google
     '   2. We pull out the elevation data from the XML file
 
     Public Sub Request_data(ByRef G_P As GE_Point, PathDistanceM As Double)
-        Dim i, j, k, m, duration_ext As Integer
+        Dim i, j, k, m, full_segments As Integer
         Dim Array_spot As Integer = 0
         Dim Number_of_segments As Double
 
@@ -50,10 +50,9 @@ Public Class Google
         ' 333 points and 7.4 batches, Fix keeps 7, and the rest go in the final request.
         Number_of_segments = PathDistanceM / 30 / GoogleRequestLength
 
-        duration_ext = Fix(Number_of_segments)
+        full_segments = Fix(Number_of_segments)
 
 
-        'Labeled section 1 to keep track of code/lines
         G_P.NumberOfDatapoints = Math.Round(PathDistanceM / 30)
 
         'see class definition for how this is disclosed
@@ -66,7 +65,7 @@ Public Class Google
         i = 0
         ' A path under 1350 m has no full batch, so the whole path is sent by the final request
         ' alone.
-        Do While i < duration_ext
+        Do While i < full_segments
 
             q = "http://maps.googleapis.com/maps/api/elevation/xml?locations="
             'this is the start of every google request
@@ -99,9 +98,8 @@ Public Class Google
 
             'google requ qest has started and this section signifies that we have recieved data back and put it into contents
 
-            'Section 1.22
 
-            'Section 1.23 Getting to the data we need
+            'Getting to the data we need
             'Note- contents is what comes back from google, it appears to be in XML form
             'must remove the element </ElevationResponse>
             'because the junk at the end of the line at </ElevationResponse> messes with the strings
@@ -133,15 +131,15 @@ Public Class Google
 
 
                 If expr.Contains("</resolution") Then
-                    Dim e_rror As Integer
+                    Dim resolution As Integer
                     ' The 8-character prefix is read with "." as its decimal point, whatever the
                     ' culture, and rounded to Integer, so a non-numeric prefix throws. Any
                     ' resolution above 11 is stored as 15.
-                    e_rror = Double.Parse(Strings.Left(sPass(m), 8), CultureInfo.InvariantCulture)
+                    resolution = Double.Parse(Strings.Left(sPass(m), 8), CultureInfo.InvariantCulture)
 
-                    If e_rror > 11 Then
+                    If resolution > 11 Then
                         G_P.GE_Error(Array_spot - 1) = 15
-                    Else : G_P.GE_Error(Array_spot - 1) = e_rror
+                    Else : G_P.GE_Error(Array_spot - 1) = resolution
                     End If
 
                 End If
@@ -160,7 +158,6 @@ Public Class Google
 
         Loop
 
-        'Section 1.1  In G_P.NumberOfDatapoints
         'This is for getting the data for the last segment of the path that is cut off (since
         ' i set the full_segments of the path to be a bit less than it should be )
 
@@ -197,12 +194,12 @@ Public Class Google
 
 
             If expr.Contains("</resolution") Then
-                Dim e_rror As Integer
-                e_rror = Double.Parse(Strings.Left(sPass(m), 8), CultureInfo.InvariantCulture)
+                Dim resolution As Integer
+                resolution = Double.Parse(Strings.Left(sPass(m), 8), CultureInfo.InvariantCulture)
 
-                If e_rror > 11 Then
+                If resolution > 11 Then
                     G_P.GE_Error(Array_spot - 1) = 15
-                Else : G_P.GE_Error(Array_spot - 1) = e_rror
+                Else : G_P.GE_Error(Array_spot - 1) = resolution
                 End If
 
             End If
