@@ -13,14 +13,14 @@ Partial Public Class MainWindow
 		
 		
 		' Variables
-		Dim atlA As String
-		Dim atlB As String
+		Dim latA As String
+		Dim latB As String
 		Dim lonA As String
 		Dim lonB As String
 		Dim StrURL As String
 		
 		'Retrieve Lat Lon A from Popped Form: This is the same as File New All otherwise
-		atlA = MathFunctions.lat1.ToString(CultureInfo.InvariantCulture)
+		latA = MathFunctions.lat1.ToString(CultureInfo.InvariantCulture)
 		lonA = MathFunctions.lon1.ToString(CultureInfo.InvariantCulture)
 		
 		' ********Make chart form Google Data*********
@@ -28,10 +28,10 @@ Partial Public Class MainWindow
 		' **** For Point A ****
 		
 		' Start to build URL Point A
-		StrURL = "http://maps.googleapis.com/maps/api/staticmap?center=" + atlA + "," + lonA + "&size=640x640"
+		StrURL = "http://maps.googleapis.com/maps/api/staticmap?center=" + latA + "," + lonA + "&size=640x640"
 		
 		StrURL = StrURL + "&" _
-				+ "markers=color:blue%7Clabel:A%7C" + atlA + "," + lonA
+				+ "markers=color:blue%7Clabel:A%7C" + latA + "," + lonA
 		StrURL = StrURL + "&Zoom=17"
 		
 		Dim UrlStringGoogleMap As String = ""
@@ -44,14 +44,14 @@ Partial Public Class MainWindow
 		' *** For Point B ****
 		
 		'Retrieve Lat Lon B from Popped Form
-		atlB = MathFunctions.lat2.ToString(CultureInfo.InvariantCulture)
+		latB = MathFunctions.lat2.ToString(CultureInfo.InvariantCulture)
 		lonB = MathFunctions.lon2.ToString(CultureInfo.InvariantCulture)
 		
 		' Start to build URL Point B
-		StrURL = "http://maps.googleapis.com/maps/api/staticmap?center=" + atlB + "," + lonB + "&size=640x640"
+		StrURL = "http://maps.googleapis.com/maps/api/staticmap?center=" + latB + "," + lonB + "&size=640x640"
 		
 		StrURL = StrURL + "&" _
-				+ "markers=color:blue%7Clabel:B%7C" + atlB + "," + lonB
+				+ "markers=color:blue%7Clabel:B%7C" + latB + "," + lonB
 		StrURL = StrURL + "&Zoom=17"
 		
 		'          ·═·. Add the Mapview Do you want hybrid, Terrain, street, or Satellite?
@@ -64,7 +64,7 @@ Partial Public Class MainWindow
 		Dim Point As Integer
 		' Math.Round uses banker's rounding, so 101 samples give 50.5, which rounds to index 50,
 		' and 11 samples give index 6. At least one sample is needed.
-		Point = CInt(Math.Round(MathFunctions.GoogleData.NumberOfDatapoints / 2))
+		Point = Math.Round(MathFunctions.GoogleData.NumberOfDatapoints / 2)
 		' Workingdatapoint holds the distance in meters at the middle sample, not its index.
 		' Create_Chart2 centres its zoom window on that distance.
 		MathFunctions.GoogleData.Workingdatapoint = MathFunctions.GoogleData.distance(Point)
@@ -201,7 +201,7 @@ Partial Public Class MainWindow
 			Next
 			Chart2.Series(3).Color = Color.Pink
 			Chart2.Series(3).BorderWidth = 3
-			Chart2.Series(3).BorderDashStyle = CType(-1, ChartDashStyle)
+			Chart2.Series(3).BorderDashStyle = -1
 		Else
 			Chart2.Series(3).Points.Clear()
 		End If
@@ -218,7 +218,7 @@ Partial Public Class MainWindow
 			Next
 			Chart2.Series(4).Color = Color.Orange
 			Chart2.Series(4).BorderWidth = 3
-			Chart2.Series(4).BorderDashStyle = CType(-1, ChartDashStyle)
+			Chart2.Series(4).BorderDashStyle = -1
 		Else
 			Chart2.Series(4).Points.Clear()
 		End If
