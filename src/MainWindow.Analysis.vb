@@ -67,10 +67,10 @@ Partial Public Class MainWindow
             lon1 = Math.Round(lon1, 6)
             lat2 = Math.Round(lat2, 6)
             lon2 = Math.Round(lon2, 6)
-            rlat1 = CDbl(lat1) * pi / 180.0
-            rlon1 = CDbl(lon1) * pi / 180.0
-            rlat2 = CDbl(lat2) * pi / 180.0
-            rlon2 = CDbl(lon2) * pi / 180.0
+            rlat1 = lat1 * pi / 180.0
+            rlon1 = lon1 * pi / 180.0
+            rlat2 = lat2 * pi / 180.0
+            rlon2 = lon2 * pi / 180.0
             lat1dec.Text = lat1
             lon1dec.Text = lon1
             lat2dec.Text = lat2
@@ -141,8 +141,6 @@ Partial Public Class MainWindow
                 d2 = d2 / 68032 ' 50% fresnel K 4/3 Earth Model
 
                 MaxGroundCurve.Text = Math.Round(d2, 2)
-
-                tempA = 0
 
                 site1ge.Text = GoogleData.GE(0)
                 ' The last profile point is site B. This needs at least one data point.
@@ -245,12 +243,10 @@ Partial Public Class MainWindow
     Private Sub Create_Chart(ByRef G_P As GE_Point)
 
         Chart1.Series(0).Points.Clear()
-        Dim i, j, k, l, m, n As Integer
+        Dim i, n As Integer
 
-        k = 0
-        l = G_P.NumberOfDatapoints - 1
-        For i = k To l Step 1
-            Chart1.Series(0).Points.AddXY(CDbl(G_P.distance(i)), CDbl(G_P.GE(i)))
+        For i = 0 To G_P.NumberOfDatapoints - 1
+            Chart1.Series(0).Points.AddXY(G_P.distance(i), G_P.GE(i))
         Next
         Chart1.Series(0).ChartType = DataVisualization.Charting.SeriesChartType.Area
         Chart1.Series(0).Name = " Ground Elevation"
@@ -281,10 +277,8 @@ Partial Public Class MainWindow
         Chart1.Series(1).ChartType = DataVisualization.Charting.SeriesChartType.Line
         Chart1.Series(1).Name = " Correction for Curvature of the Earth "
         If CBEarthCurve.Checked = True Then
-            k = 0
-            m = G_P.NumberOfDatapoints - 1
-            For i = k To m Step 1
-                Chart1.Series(1).Points.AddXY(CDbl(G_P.distance(i)), CDbl(G_P.Groundswell(i)))
+            For i = 0 To G_P.NumberOfDatapoints - 1
+                Chart1.Series(1).Points.AddXY(G_P.distance(i), G_P.Groundswell(i))
             Next
             Chart1.Series(1).Color = Color.LightGreen
             Chart1.Series(1).BorderWidth = 3
@@ -297,12 +291,10 @@ Partial Public Class MainWindow
         Chart1.Series(2).ChartType = DataVisualization.Charting.SeriesChartType.FastLine
         Chart1.Series(2).Name = " Terrain Resolution Error  "
         If CBTerrainError.Checked = True Then
-            k = 0
-            l = G_P.NumberOfDatapoints - 1
-            For i = k To l Step 1
+            For i = 0 To G_P.NumberOfDatapoints - 1
                 ' n is an Integer, so the plotted error line is rounded to whole metres.
                 n = G_P.Groundswell(i) + G_P.GE_Error(i)
-                Chart1.Series(2).Points.AddXY(CDbl(G_P.distance(i)), CDbl(n))
+                Chart1.Series(2).Points.AddXY(G_P.distance(i), n)
             Next
             Chart1.Series(2).Color = Color.Red
         Else
@@ -313,10 +305,8 @@ Partial Public Class MainWindow
         Chart1.Series(3).ChartType = DataVisualization.Charting.SeriesChartType.Line
         Chart1.Series(3).Name = " Fresnel Zone"
         If CBFresnelZone.Checked = True Then
-            k = 0
-            j = G_P.NumberOfDatapoints - 1
-            For i = k To j Step 1
-                Chart1.Series(3).Points.AddXY(CDbl(G_P.distance(i)), CDbl(G_P.FresnelZone(i)))
+            For i = 0 To G_P.NumberOfDatapoints - 1
+                Chart1.Series(3).Points.AddXY(G_P.distance(i), G_P.FresnelZone(i))
             Next
             Chart1.Series(3).Color = Color.Pink
             Chart1.Series(3).BorderWidth = 3
@@ -329,10 +319,8 @@ Partial Public Class MainWindow
         Chart1.Series(4).ChartType = DataVisualization.Charting.SeriesChartType.Line
         Chart1.Series(4).Name = " Fresnel Zone 60% "
         If CBfresnelzone60.Checked = True Then
-            k = 0
-            j = G_P.NumberOfDatapoints - 1
-            For i = k To j Step 1
-                Chart1.Series(4).Points.AddXY(CDbl(G_P.distance(i)), CDbl(G_P.FresnelZone60(i)))
+            For i = 0 To G_P.NumberOfDatapoints - 1
+                Chart1.Series(4).Points.AddXY(G_P.distance(i), G_P.FresnelZone60(i))
             Next
             Chart1.Series(4).Color = Color.Orange
             Chart1.Series(4).BorderWidth = 3
@@ -345,10 +333,8 @@ Partial Public Class MainWindow
         Chart1.Series(5).ChartType = DataVisualization.Charting.SeriesChartType.Line
         Chart1.Series(5).Name = " Path"
         If CBPathProfile.Checked = True Then
-            k = 0
-            j = G_P.NumberOfDatapoints - 1
-            For i = k To j Step 1
-                Chart1.Series(5).Points.AddXY(CDbl(G_P.distance(i)), CDbl(G_P.path(i)))
+            For i = 0 To G_P.NumberOfDatapoints - 1
+                Chart1.Series(5).Points.AddXY(G_P.distance(i), G_P.path(i))
             Next
 
             Chart1.Series(5).Color = Color.Blue
@@ -387,8 +373,6 @@ Partial Public Class MainWindow
             Googlestreetmap = "http://maps.googleapis.com/maps/api/staticmap?center=" & googlelat & "," & googlelon & "&size=640x640"
             Googlestreetmap = Googlestreetmap & "&markers=color:blue%7Clabel:P%7C" & googlelat & "," & googlelon
             Googlestreetmap = Googlestreetmap & "&Zoom=17"
-
-            fil = ""
 
             fil = Googlestreetmap & "&maptype=terrain"
             ' The downloads are synchronous and block the form until both images arrive. A failed

@@ -11,8 +11,6 @@ Module PathErrorchecking
         Dim PathViolation As Boolean = False
         Dim GEViolation As Boolean = False
         Dim RXGE As Integer
-        Dim TXRx As Integer = 1
-        Dim linenumber As Integer = 1
         ' Math the GE profile >= Groundswell/objects , Dist , GE profile, GE Error + GE profile
 
         'Check to see if there is a violation of the GE results to terrian
@@ -31,7 +29,6 @@ Module PathErrorchecking
                 GEViolation = True
 
                 MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "Path Blocked")
-                linenumber = linenumber + 1
             ElseIf googledata.GE(RXGE) <= googledata.path(RXGE) Then
                 PathViolation = False
             End If
@@ -47,7 +44,6 @@ Module PathErrorchecking
                 If (googledata.GE(RXGE) + googledata.GE_Error(RXGE)) > googledata.path(RXGE) And Not PathViolation Then
                     PathViolation = True
                     MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "*Path Terrian Error Violation ")
-                    linenumber = linenumber + 1
                 ElseIf (googledata.GE(RXGE) + googledata.GE_Error(RXGE)) <= googledata.path(RXGE) Then
                     PathViolation = False
                 End If
@@ -65,7 +61,6 @@ Module PathErrorchecking
                 If googledata.GE(RXGE) > googledata.FresnelZone60(RXGE) And Not PathViolation Then
                     PathViolation = True
                     MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "*Fresnel Zone 60%")
-                    linenumber = linenumber + 1
                 ElseIf googledata.GE(RXGE) <= googledata.FresnelZone60(RXGE) Then
                     PathViolation = False
                 End If
@@ -79,7 +74,6 @@ Module PathErrorchecking
                 If (googledata.GE(RXGE) + googledata.GE_Error(RXGE)) > googledata.FresnelZone60(RXGE) And Not PathViolation Then
                     PathViolation = True
                     MainWindow.DataGridView1.Rows.Add(googledata.distance(RXGE), googledata.lat_array(RXGE), googledata.lon_array(RXGE), googledata.GE(RXGE), "*Fresnel Zone 60% GE Error")
-                    linenumber = linenumber + 1
                 ElseIf (googledata.GE(RXGE) + googledata.GE_Error(RXGE)) <= googledata.FresnelZone60(RXGE) Then
                     PathViolation = False
                 End If
