@@ -15,7 +15,7 @@ Partial Public Class MainWindow
         Dim tempB As Double
         Dim rxlevel As Double
         Dim GroundAmsl_1 As Double
-        Dim GroundAmsl_3 As Double
+        Dim GroundAmsl_2 As Double
 
         ' Both coordinate checks always run, so both messages can appear. A box that is empty or
         ' not a number fails its check, and any failure sets Alarm and stops all calculation.
@@ -155,18 +155,18 @@ Partial Public Class MainWindow
                 B_ANT_RC.Text = PathEquiment.RC_B
 
                 GroundAmsl_1 = tempA + GoogleData.GE(0)
-                GroundAmsl_3 = tempB + GoogleData.GE(GoogleData.NumberOfDatapoints - 1)
+                GroundAmsl_2 = tempB + GoogleData.GE(GoogleData.NumberOfDatapoints - 1)
 
                 site1AMSL.Text = Math.Round(GroundAmsl_1, 0)
-                site2AMSL.Text = Math.Round(GroundAmsl_3, 0)
+                site2AMSL.Text = Math.Round(GroundAmsl_2, 0)
 
                 ' Tilt angle in degrees is atan(height difference / distance). Example: B 50 m
                 ' higher over 10 000 m gives +0.29° at A and −0.29° at B.
-                tempA = GroundAmsl_3 - GroundAmsl_1
+                tempA = GroundAmsl_2 - GroundAmsl_1
                 tempA = tempA / GoogleData.PathDistanceM
                 tempA = Math.Atan(tempA) * (180 / pi)
 
-                tempB = GroundAmsl_1 - GroundAmsl_3
+                tempB = GroundAmsl_1 - GroundAmsl_2
                 tempB = tempB / GoogleData.PathDistanceM
                 tempB = Math.Atan(tempB) * (180 / pi)
 

@@ -102,11 +102,11 @@ Partial Public Class MainWindow
                 ' The first line is treated as a header and skipped. Its split values are never
                 ' used. An empty file makes ReadLine return Nothing, so Split throws and the Catch
                 ' reports it.
-                Dim inTest3 As String = sr1.ReadLine
-                Dim values() As String = inTest3.Split(New Char() {","c})
+                Dim siteHeader As String = sr1.ReadLine
+                Dim values() As String = siteHeader.Split(New Char() {","c})
                 Do While Not sr1.EndOfStream
-                    Dim inTest33 As String = sr1.ReadLine
-                    Dim sValues() As String = CsvFields(inTest33)
+                    Dim siteLine As String = sr1.ReadLine
+                    Dim sValues() As String = CsvFields(siteLine)
                     ' Each site row must split into at least 15 fields. A shorter row throws, the
                     ' Catch below reports it, and the rows after it are not loaded, while rows
                     ' already added stay in the grid. A quoted value is one field, commas and all.
@@ -128,13 +128,13 @@ Partial Public Class MainWindow
             Try
                 sr = New StreamReader(PathDatabaseName)
                 ' The first line of the path file is likewise skipped as a header.
-                Dim inTest As String = sr.ReadLine
-                Dim values() As String = inTest.Split(New Char() {","c})
+                Dim pathLine As String = sr.ReadLine
+                Dim values() As String = pathLine.Split(New Char() {","c})
                 Dim PolarizationH, PolarizationV, ATPC, Interference As Boolean
 
                 While Not sr.EndOfStream
-                    inTest = sr.ReadLine
-                    values = CsvFields(inTest)
+                    pathLine = sr.ReadLine
+                    values = CsvFields(pathLine)
                     ' Only an exact "T" sets a flag. "t", "True", "1" or a padded " T" all read as
                     ' False.
                     If values(0) = "T" Then
